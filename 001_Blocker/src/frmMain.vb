@@ -1,0 +1,196 @@
+Imports Microsoft.Win32
+
+Public Class frmMain
+    Private PAth As String = Application.StartupPath
+    Private Sub frmMain_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        ' Closing is always cancelled, so the form cannot be shut by the user; only the End
+        ' statements in btnExit_Click and btnUpdate_Click stop the program.
+        e.Cancel = True
+    End Sub
+    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        lblCurVersion.Text = My.Application.Info.Version.ToString
+    End Sub
+
+    Public Sub LoadList()
+        Try
+            OpenDBConn()
+
+            DBCommand = New OleDb.OleDbCommand("SELECT * from TBlock", DBConn)
+            DBRead = DBCommand.ExecuteReader()
+            lst.Items.Clear()
+            While DBRead.Read
+                ' Column 1, the second column of TBlock, holds the process name.
+                lst.Items.Add(DBRead(1))
+            End While
+
+        Catch ex As Exception
+            MsgBox("Error to load list: " & Err.Description, MsgBoxStyle.Exclamation)
+            Exit Sub
+        End Try
+        CloseDBConn()
+    End Sub
+
+    Private Sub btnDel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDel.Click
+        frmManage.ShowDialog()
+    End Sub
+
+    Private Sub UpdateAuto()
+        Try
+
+
+        Catch ex As Exception
+            MsgBox(Err.Number.ToString & ":" & Err.Description)
+        End Try
+    End Sub
+
+    Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
+
+        ' Hiding keeps Timer1 running, so monitoring continues while only the tray icon shows.
+        frmPwd.nti.Visible = True
+
+        Me.Hide()
+    End Sub
+    Private Sub CreateAutoStart()
+        Try
+            Dim key As RegistryKey = Registry.LocalMachine.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run", True)
+            Dim Subkey As RegistryKey = key.CreateSubKey("Sytaza")
+            Subkey.SetValue("Blocker", PAth & "\Blocker.exe")
+        Catch ex As Exception
+            MsgBox("Error Auto Start " & Err.Number & ":" & Err.Description)
+            Exit Sub
+        End Try
+    End Sub
+    Private Sub CreateAutoStart2()
+        Try
+            Dim key As RegistryKey = Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run", True)
+            Dim Subkey As RegistryKey = key.CreateSubKey("Sytaza")
+            Subkey.SetValue("Blocker", PAth & "\Blocker.exe")
+        Catch ex As Exception
+            MsgBox("Error Auto Start " & Err.Number & ":" & Err.Description)
+            Exit Sub
+        End Try
+    End Sub
+
+    Private Sub RemoveAutoStart()
+        Try
+            Dim regKey As RegistryKey = Registry.LocalMachine.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run", True)
+
+            ' Passing False means no error when the value is absent.
+            regKey.DeleteValue("Blocker", False)
+            regKey.Close()
+        Catch ex As Exception
+            MsgBox(Err.Number & ":" & Err.Description)
+            Exit Sub
+        End Try
+    End Sub
+
+
+    Private Sub NotifyIcon1_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        frmPwd.WindowState = FormWindowState.Normal
+        frmPwd.nti.Visible = False
+
+    End Sub
+
+
+    Private getnametouseforblocking As String
+
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
+        ' The list is re-read from the database on every tick (Interval 1000), so edits made in
+        ' the manager take effect within about a second.
+        Call LoadList()
+        Try
+
+            For i = 0 To lst.Items.Count - 1
+                getnametouseforblocking = lst.Items(i).ToString
+
+                ' GetProcessesByName matches the process name without its ".exe" extension, so
+                ' list entries must be stored that way.
+                For Each p As Process In Process.GetProcessesByName(getnametouseforblocking)
+                    Try
+                        p.Kill()
+
+                        MsgBox("You do not have the permission to run this application. Consult the admin. " & "(" & getnametouseforblocking & ")", MsgBoxStyle.Information, )
+
+                        ' Leaves the loop after the first instance is killed, so one warning is
+                        ' shown per name per tick; further instances of the same name are caught
+                        ' on later ticks.
+                        Exit For
+                    Catch ex As System.ComponentModel.Win32Exception
+                        ' Win32Exception means this instance could not be ended; the next instance
+                        ' is tried.
+                        Continue For
+                    End Try
+                Next
+            Next
+
+        Catch ex As System.InvalidOperationException
+            MsgBox("Error Block: " & Err.Description)
+
+            Exit Sub
+        End Try
+    End Sub
+
+
+    Private Sub lst_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lst.SelectedIndexChanged
+
+    End Sub
+
+    Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
+        Dim exitvalue As Integer
+        exitvalue = MsgBox("Blocker will stop monitoring if you exit. Sure to exit?", MsgBoxStyle.OkCancel, )
+        ' A value of 1 is the OK button.
+        If exitvalue = 1 Then
+            End
+        End If
+
+    End Sub
+    Private Sub chkAuto_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+
+
+    End Sub
+
+    Private Sub btnUpdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUpdate.Click
+        Dim exitvalue As Integer
+        exitvalue = MsgBox("Sytaza Blocker will cease monitoring for upgrade process. Sure to exit and proceed with upgrade?", MsgBoxStyle.OkCancel, )
+        If exitvalue = 1 Then
+            Try
+                ' If Start throws, End is never reached and monitoring carries on.
+                Process.Start(AppPath & "\Update.exe")
+
+                End
+            Catch ex As Exception
+                MsgBox("Failed to run upgrade program.")
+                Exit Sub
+            End Try
+        End If
+    End Sub
+
+    Private Sub NotifyIcon1_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+
+
+    End Sub
+
+    Private Sub link_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles link.LinkClicked
+        Try
+            Process.Start("http://www.cytanix.com")
+
+        Catch ex As Exception
+            Exit Sub
+        End Try
+    End Sub
+
+    Private Sub LinkLabel1_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
+        Try
+            Process.Start("http://www.cytanix.com")
+
+        Catch ex As Exception
+            Exit Sub
+        End Try
+    End Sub
+    Private Sub btnMin2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMin2.Click
+
+        frmPwd.nti.Visible = True
+
+        Me.Hide()
+    End Sub
+End Class
