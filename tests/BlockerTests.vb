@@ -1,0 +1,115 @@
+Imports Blocker
+Imports BlockerForms = Blocker.My.MyProject
+
+''' <summary>Blocker's jobs, through its own forms, each on a fresh copy of its database.</summary>
+Public Class BlockerTests
+    Private ReadOnly db As String = FreshDatabase("001_Blocker/src/SytazaBlocker.sql", "SytazaBlocker.mdb")
+
+    Public Sub New()
+        modDB.DBPath = Path.GetDirectoryName(db) & "\SytazaBlocker.mdb;"
+    End Sub
+
+    <Fact>
+    Public Sub BlocksEveryListedProcessEachTickAndNamesIt()
+        Dim listed As Process = Process.Start("sleep", "60")
+        Dim other As Process = Process.Start("tail", "-f /dev/null")
+        Query(db, "INSERT INTO TBlock (ProgName) VALUES ('sleep')")
+        Dim shown = Run(Sub()
+                            BlockerForms.Forms.frmPwd.Show()
+                            Fire(BlockerForms.Forms.frmMain.Timer1, "OnTick")
+                        End Sub)
+        Assert.True(listed.WaitForExit(5000))
+        Assert.False(other.HasExited)
+        other.Kill()
+        Assert.Contains("You do not have the permission to run this application. Consult the admin. (sleep)", shown)
+    End Sub
+
+    <Fact>
+    Public Sub PasswordWindowOpensTheListOnlyForTheStoredPassword()
+        Query(db, "INSERT INTO TBlock (ProgName) VALUES ('notepad')")
+        Run(Sub()
+                Dim pwd = BlockerForms.Forms.frmPwd
+                pwd.Show()
+                pwd.txtPwd.Text = "wrong"
+                Click(pwd.btnOK)
+                Assert.Equal({"Wrong password. Access denied!!!"}, Shown)
+                Assert.False(BlockerForms.Forms.frmMain.Visible)
+                pwd.txtPwd.Text = "admin"
+                Click(pwd.btnOK)
+                Assert.True(BlockerForms.Forms.frmMain.Visible)
+                Assert.Equal({"notepad"}, BlockerForms.Forms.frmMain.lst.Items.Cast(Of Object).Select(Function(i) i.ToString()))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ChangePasswordNeedsTheOldOneAndAMatchingConfirmation()
+        Run(Sub()
+                Dim change = BlockerForms.Forms.frmPwdChange
+                change.Show()
+                change.txtPwdOld.Text = "wrong"
+                Click(change.btnOK)
+                change.txtPwdOld.Text = "admin"
+                change.txtPwdNew.Text = "secret"
+                change.txtPwdConfirm.Text = "other"
+                Click(change.btnOK)
+                change.txtPwdConfirm.Text = "secret"
+                Click(change.btnOK)
+                Assert.Equal({"Denied!!! Existing password not correct.", "Denied!!! New password and confirmation do not match.", "Password successfully changed."}, Shown)
+            End Sub)
+        Assert.Equal({"secret"}, Query(db, "SELECT Pwd FROM TGen WHERE TID = '1'"))
+    End Sub
+
+    <Fact>
+    Public Sub ManagerAddsBlocksUnblocksAndDeletesNamesAndTheMainListFollows()
+        Run(Sub()
+                Dim manage = BlockerForms.Forms.frmManage
+                Dim items = Function(l As ListBox) l.Items.Cast(Of Object).Select(Function(i) i.ToString()).ToArray()
+                manage.Show()
+                Click(manage.btnAdd)
+                manage.txtName.Text = "blockme1"
+                Click(manage.btnAdd)
+                manage.txtName.Text = "blockme2"
+                Click(manage.btnAdd)
+                Assert.Equal({"blockme1", "blockme2"}, items(manage.lst))
+                manage.lst.SelectedItem = "blockme1"
+                Click(manage.btnRight)
+                manage.lst.SelectedItem = "blockme1"
+                Click(manage.btnRight)
+                Assert.Equal({"blockme1"}, items(manage.lstBlock))
+                BlockerForms.Forms.frmMain.LoadList()
+                Assert.Equal({"blockme1"}, items(BlockerForms.Forms.frmMain.lst))
+                manage.lstBlock.SelectedIndex = 0
+                Click(manage.btnLeft)
+                Assert.Empty(items(manage.lstBlock))
+                Click(manage.btnAddAll)
+                Assert.Equal({"blockme1", "blockme2"}, items(manage.lstBlock))
+                Click(manage.btnDelAll)
+                Assert.Empty(items(manage.lstBlock))
+                manage.lst.SelectedItem = "blockme2"
+                Click(manage.btnRemove)
+                Assert.Equal({"blockme1"}, items(manage.lst))
+                Assert.Equal({"Enter the process name.", "Item has already been selected.", "Sure to delete blockme2 ?"}, Shown)
+            End Sub, DialogResult.OK, DialogResult.OK, DialogResult.Yes)
+    End Sub
+
+    <Fact>
+    Public Sub HidesToTheTrayAndComesBackThroughThePasswordWindow()
+        Run(Sub()
+                Dim pwd = BlockerForms.Forms.frmPwd
+                Dim main = BlockerForms.Forms.frmMain
+                pwd.Show()
+                pwd.txtPwd.Text = "admin"
+                Click(pwd.btnOK)
+                Click(main.btnClose)
+                Assert.False(main.Visible)
+                Assert.True(pwd.nti.Visible)
+                Fire(pwd.nti, "OnClick")
+                Assert.True(pwd.Visible)
+                pwd.txtPwd.Text = "admin"
+                Click(pwd.btnOK)
+                Assert.True(main.Visible)
+                Click(main.btnExit)
+                Assert.Equal({"Blocker will stop monitoring if you exit. Sure to exit?"}, Shown)
+            End Sub, DialogResult.Cancel)
+    End Sub
+End Class

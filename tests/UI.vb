@@ -1,0 +1,83 @@
+Imports System.Reflection
+Imports System.Threading
+
+''' <summary>
+''' Drives a program's own forms as a user would: each action runs on a UI thread of its own (so the
+''' programs' default form instances start fresh), the message boxes it shows are read and answered.
+''' </summary>
+Friend Module UI
+    Private Const Hidden As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance
+
+    ''' <summary>The message boxes shown so far in the running action.</summary>
+    Public Shown As New List(Of String)
+
+    ''' <summary>Runs the action; each message box gets the next answer (OK when none is left). Returns their texts.</summary>
+    Function Run(ByVal action As Action, ByVal ParamArray answers() As DialogResult) As List(Of String)
+        Dim shown As New List(Of String)
+        UI.Shown = shown
+        Dim failure As Exception = Nothing
+        Dim worker As New Thread(
+            Sub()
+                Dim queue As New Queue(Of DialogResult)(answers)
+                Dim watch As New System.Windows.Forms.Timer With {.Interval = 100}
+                AddHandler watch.Tick,
+                    Sub()
+                        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                            If f.GetType().Name = "MessageBoxForm" AndAlso f.Visible Then
+                                shown.Add(CStr(f.GetType().GetField("msgbox_text", Hidden).GetValue(f)))
+                                f.DialogResult = If(queue.Count > 0, queue.Dequeue(), DialogResult.OK)
+                            End If
+                        Next
+                    End Sub
+                watch.Start()
+                Try
+                    action()
+                Catch ex As Exception
+                    failure = ex
+                End Try
+                watch.Dispose()
+            End Sub)
+        worker.SetApartmentState(ApartmentState.STA)
+        worker.Start()
+        worker.Join()
+        If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
+        Return shown
+    End Function
+
+    ''' <summary>Raises a control's event as its On... method does, e.g. Fire(btnOK, "OnClick").</summary>
+    Sub Fire(ByVal target As Object, ByVal onMethod As String)
+        target.GetType().GetMethod(onMethod, Hidden, Nothing, {GetType(EventArgs)}, Nothing).Invoke(target, {EventArgs.Empty})
+    End Sub
+
+    Sub Click(ByVal target As Control)
+        Fire(target, "OnClick")
+    End Sub
+
+    ''' <summary>Lets the form's timers and posted work run for the given time.</summary>
+    Sub Pump(ByVal milliseconds As Integer)
+        Dim until As Date = Date.Now.AddMilliseconds(milliseconds)
+        While Date.Now < until
+            Application.DoEvents()
+            Thread.Sleep(20)
+        End While
+    End Sub
+
+    ''' <summary>A new database file made from a program's schema, as its build makes it.</summary>
+    Function FreshDatabase(ByVal schema As String, ByVal name As String) As String
+        Dim dir As String = Path.Combine(Path.GetTempPath(), "tests-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(dir)
+        Dim file As String = Path.Combine(dir, name)
+        Dim root As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", ".."))
+        Dim p As Process = Process.Start(New ProcessStartInfo("sqlite3", """" & file & """ "".read '" & Path.Combine(root, schema) & "'""") With {.UseShellExecute = False})
+        p.WaitForExit()
+        Return file
+    End Function
+
+    ''' <summary>Rows of a query on a database file, each row's columns joined with "|".</summary>
+    Function Query(ByVal file As String, ByVal sql As String) As List(Of String)
+        Dim p As Process = Process.Start(New ProcessStartInfo("sqlite3", """" & file & """ """ & sql & """") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Dim rows As New List(Of String)(p.StandardOutput.ReadToEnd().Split({vbLf}, StringSplitOptions.RemoveEmptyEntries))
+        p.WaitForExit()
+        Return rows
+    End Function
+End Module
