@@ -13,7 +13,7 @@ Public Class ValmeVexTests
 
     Public Sub New()
         agent = Process.Start(New ProcessStartInfo("mono", "ValmeVex.exe") With {.WorkingDirectory = bin, .UseShellExecute = False, .RedirectStandardOutput = True})
-        Assert.True(WaitFor(Function() Windows().Contains("Locked")), "the lock screen shows at start")
+        Assert.True(Xdo.WaitFor(Function() Xdo.Windows().Contains("Locked")), "the lock screen shows at start")
     End Sub
 
     Private Function Send(ByVal command As String) As String
@@ -25,43 +25,27 @@ Public Class ValmeVexTests
         End Using
     End Function
 
-    ''' <summary>Titles of the visible windows on the display.</summary>
-    Private Shared Function Windows() As List(Of String)
-        Dim p As Process = Process.Start(New ProcessStartInfo("xdotool", "search --onlyvisible --name . getwindowname %@") With {.UseShellExecute = False, .RedirectStandardOutput = True})
-        Dim names As New List(Of String)(p.StandardOutput.ReadToEnd().Split({vbLf}, StringSplitOptions.RemoveEmptyEntries))
-        p.WaitForExit()
-        Return names
-    End Function
-
-    Private Shared Function WaitFor(ByVal condition As Func(Of Boolean)) As Boolean
-        For i As Integer = 1 To 50
-            If condition() Then Return True
-            Threading.Thread.Sleep(200)
-        Next
-        Return False
-    End Function
-
     Public Sub Dispose() Implements IDisposable.Dispose
         If Not agent.HasExited Then agent.Kill()
-        WaitFor(Function() Not Windows().Contains("Locked"))
+        Xdo.WaitFor(Function() Not Xdo.Windows().Contains("Locked"))
     End Sub
 
     <Fact>
     Public Sub StartpcUnlocksAndBlockscreenLocksAgain()
         Assert.Equal("###OKBLOCKSCREEN###", Send("BLOCKSCREEN"))
-        Assert.True(WaitFor(Function() Windows().FindAll(Function(w) w = "Locked").Count = 2))
+        Assert.True(Xdo.WaitFor(Function() Xdo.Windows().FindAll(Function(w) w = "Locked").Count = 2))
         Assert.Equal("###OKSTARTPC###", Send("STARTPC"))
-        Assert.True(WaitFor(Function() Not Windows().Contains("Locked")))
+        Assert.True(Xdo.WaitFor(Function() Not Xdo.Windows().Contains("Locked")))
         Assert.Equal("###OKBLOCKSCREEN###", Send("BLOCKSCREEN"))
-        Assert.True(WaitFor(Function() Windows().Contains("Locked")))
+        Assert.True(Xdo.WaitFor(Function() Xdo.Windows().Contains("Locked")))
     End Sub
 
     <Fact>
     Public Sub WarningsAndPopInShowTheirWindowsAndEveryOtherCommandAnswers()
         Assert.Equal("###OKWARNING1###", Send("WARNING1"))
-        Assert.True(WaitFor(Function() Windows().Contains("Warning")))
+        Assert.True(Xdo.WaitFor(Function() Xdo.Windows().Contains("Warning")))
         Assert.Equal("###OKPOPIN###", Send("POPIN"))
-        Assert.True(WaitFor(Function() Windows().Contains("Restart")))
+        Assert.True(Xdo.WaitFor(Function() Xdo.Windows().Contains("Restart")))
         Assert.Equal("###OKWARNING2###", Send("WARNING2"))
         Assert.Equal("###OKRAMPA###", Send("RAMPA"))
         Assert.Equal("###OKUNBLOCKPROGRAM###", Send("UNBLOCKPROGRAM"))
@@ -71,7 +55,7 @@ Public Class ValmeVexTests
     <Fact>
     Public Sub BlockprogramStartsBlockerFromItsFolder()
         Assert.Equal("###OKBLOCKPROGRAM###", Send("BLOCKPROGRAM"))
-        Dim started As Boolean = WaitFor(Function() Windows().Contains("Login"))
+        Dim started As Boolean = Xdo.WaitFor(Function() Xdo.Windows().Contains("Login"))
         Process.Start("pkill", "-f Blocker.exe").WaitForExit()
         Assert.True(started, "Blocker's password window shows")
     End Sub
