@@ -94,7 +94,6 @@ Public Class frmLogIn
 
         If DBSet.Tables(0).Rows.Count > 0 Then
             MDIMain.ToolUser.Text = cboUserName.Text
-            Me.Dispose()
         ElseIf DBSet.Tables(0).Rows.Count = 0 Then
             MsgBox("Access denied!!!", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly)
             txtPwd.Text = ""
@@ -109,6 +108,7 @@ Public Class frmLogIn
             MDIMain.ToolPackage.Text = "Limited"
             frmPCListMC.ShowDialog()
         End If
+        Me.Dispose()
         DBCommand.Dispose()
         CloseDBConn()
         

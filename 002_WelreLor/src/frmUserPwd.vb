@@ -1,0 +1,42 @@
+Imports System.Data.OleDb
+
+Public Class frmUserPwd
+    'CHANGE PASSWORD of the user in txtUserName (filled by the caller)
+
+    Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
+        '-- VERIFY EXISTING PASSWORD IS CORRECT
+        DBSet = New DataSet
+        DBAdapter = New OleDbDataAdapter
+        OpenDBConn()
+        DBAdapter.SelectCommand = New OleDbCommand("Select * from TUser Where UserName = ? AND Pwd = ?", DBConn)
+        DBAdapter.SelectCommand.Parameters.AddWithValue("@UserName", txtUserName.Text)
+        DBAdapter.SelectCommand.Parameters.AddWithValue("@Pwd", txtPwdOld.Text)
+        DBAdapter.Fill(DBSet)
+        CloseDBConn()
+        If DBSet.Tables(0).Rows.Count = 0 Then
+            MsgBox("Denied!!! Existing password not correct.")
+            txtPwdOld.Focus()
+            Exit Sub
+        End If
+
+        '-- VERIFY NEW PASSWORD IS CONFIRMED
+        If txtPwdNew.Text <> txtPwdConfirm.Text Then
+            MsgBox("Denied!!! New password and confirmation do not match.")
+            txtPwdConfirm.Focus()
+            Exit Sub
+        End If
+
+        OpenDBConn()
+        DBCommand = New OleDbCommand("Update TUser Set Pwd = ? Where UserName = ?", DBConn)
+        DBCommand.Parameters.AddWithValue("@Pwd", txtPwdNew.Text)
+        DBCommand.Parameters.AddWithValue("@UserName", txtUserName.Text)
+        DBCommand.ExecuteNonQuery()
+        CloseDBConn()
+        MsgBox("Password successfully changed.")
+        Me.Dispose()
+    End Sub
+
+    Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
+        Me.Dispose()
+    End Sub
+End Class
