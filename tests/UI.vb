@@ -11,6 +11,9 @@ Friend Module UI
     ''' <summary>The message boxes shown so far in the running action.</summary>
     Public Shown As New List(Of String)
 
+    ''' <summary>Set by a test to work a dialog the program opens (it must close it); Run clears it.</summary>
+    Public OnDialog As Action(Of Form)
+
     ''' <summary>Runs the action; each message box gets the next answer (OK when none is left). Returns their texts.</summary>
     Function Run(ByVal action As Action, ByVal ParamArray answers() As DialogResult) As List(Of String)
         Dim shown As New List(Of String)
@@ -19,6 +22,7 @@ Friend Module UI
         Dim worker As New Thread(
             Sub()
                 Dim queue As New Queue(Of DialogResult)(answers)
+                Dim opened As New HashSet(Of Form)
                 Dim watch As New System.Windows.Forms.Timer With {.Interval = 100}
                 AddHandler watch.Tick,
                     Sub()
@@ -26,6 +30,11 @@ Friend Module UI
                             If f.GetType().Name = "MessageBoxForm" AndAlso f.Visible Then
                                 shown.Add(CStr(f.GetType().GetField("msgbox_text", Hidden).GetValue(f)))
                                 f.DialogResult = If(queue.Count > 0, queue.Dequeue(), DialogResult.OK)
+                            ElseIf f.Modal AndAlso f.Visible AndAlso Not opened.Contains(f) Then
+                                ' A window the program opens as a dialog is noted as [name]; OnDialog may work it, else it is closed.
+                                opened.Add(f)
+                                shown.Add("[" & f.Name & "]")
+                                If OnDialog IsNot Nothing Then OnDialog(f) Else f.Close()
                             End If
                         Next
                     End Sub
@@ -40,6 +49,7 @@ Friend Module UI
         worker.SetApartmentState(ApartmentState.STA)
         worker.Start()
         worker.Join()
+        OnDialog = Nothing
         If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
         Return shown
     End Function
@@ -49,7 +59,7 @@ Friend Module UI
         target.GetType().GetMethod(onMethod, Hidden, Nothing, {GetType(EventArgs)}, Nothing).Invoke(target, {EventArgs.Empty})
     End Sub
 
-    Sub Click(ByVal target As Control)
+    Sub Click(ByVal target As Object)
         Fire(target, "OnClick")
     End Sub
 
@@ -67,6 +77,7 @@ Friend Module UI
         Dim dir As String = Path.Combine(Path.GetTempPath(), "tests-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(dir)
         Dim file As String = Path.Combine(dir, name)
+        Directory.CreateDirectory(Path.GetDirectoryName(file))
         Dim root As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", ".."))
         Dim p As Process = Process.Start(New ProcessStartInfo("sqlite3", """" & file & """ "".read '" & Path.Combine(root, schema) & "'""") With {.UseShellExecute = False})
         p.WaitForExit()
