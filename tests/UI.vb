@@ -14,12 +14,30 @@ Friend Module UI
     ''' <summary>Set by a test to work a dialog the program opens (it must close it); Run clears it.</summary>
     Public OnDialog As Action(Of Form)
 
-    ''' <summary>Runs the action; each message box gets the next answer (OK when none is left). Returns their texts.</summary>
+    Private uiControl As Control
+
+    ''' <summary>
+    ''' Runs the action on the one UI thread, as the programs run on theirs; each message box gets the next
+    ''' answer (OK when none is left). Returns their texts. The forms it leaves are disposed, so the
+    ''' programs' default form instances start fresh in the next action.
+    ''' </summary>
     Function Run(ByVal action As Action, ByVal ParamArray answers() As DialogResult) As List(Of String)
+        If uiControl Is Nothing Then
+            Dim ready As New ManualResetEvent(False)
+            Dim thread As New Thread(Sub()
+                                         uiControl = New Control()
+                                         uiControl.CreateControl()
+                                         ready.Set()
+                                         Application.Run()
+                                     End Sub) With {.IsBackground = True}
+            thread.SetApartmentState(ApartmentState.STA)
+            thread.Start()
+            ready.WaitOne()
+        End If
         Dim shown As New List(Of String)
         UI.Shown = shown
         Dim failure As Exception = Nothing
-        Dim worker As New Thread(
+        uiControl.Invoke(
             Sub()
                 Dim queue As New Queue(Of DialogResult)(answers)
                 Dim opened As New HashSet(Of Form)
@@ -27,14 +45,19 @@ Friend Module UI
                 AddHandler watch.Tick,
                     Sub()
                         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                            If f.GetType().Name = "MessageBoxForm" AndAlso f.Visible Then
+                            If opened.Contains(f) OrElse Not f.Visible Then Continue For
+                            ' Each box is answered on its own thread (a program may show one from a worker thread).
+                            If f.GetType().Name = "MessageBoxForm" Then
+                                opened.Add(f)
                                 shown.Add(CStr(f.GetType().GetField("msgbox_text", Hidden).GetValue(f)))
-                                f.DialogResult = If(queue.Count > 0, queue.Dequeue(), DialogResult.OK)
-                            ElseIf f.Modal AndAlso f.Visible AndAlso Not opened.Contains(f) Then
+                                Dim answer As DialogResult = If(queue.Count > 0, queue.Dequeue(), DialogResult.OK)
+                                f.BeginInvoke(Sub() f.DialogResult = answer)
+                            ElseIf f.Modal Then
                                 ' A window the program opens as a dialog is noted as [name]; OnDialog may work it, else it is closed.
                                 opened.Add(f)
                                 shown.Add("[" & f.Name & "]")
-                                If OnDialog IsNot Nothing Then OnDialog(f) Else f.Close()
+                                Dim work As Action(Of Form) = If(OnDialog, Sub(d) d.Close())
+                                f.BeginInvoke(Sub() work(f))
                             End If
                         Next
                     End Sub
@@ -45,10 +68,10 @@ Friend Module UI
                     failure = ex
                 End Try
                 watch.Dispose()
+                For Each f As Form In Application.OpenForms.Cast(Of Form).Where(Function(x) Not x.InvokeRequired).ToList()
+                    f.Dispose()
+                Next
             End Sub)
-        worker.SetApartmentState(ApartmentState.STA)
-        worker.Start()
-        worker.Join()
         OnDialog = Nothing
         If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
         Return shown
@@ -63,10 +86,10 @@ Friend Module UI
         Fire(target, "OnClick")
     End Sub
 
-    ''' <summary>Lets the form's timers and posted work run for the given time.</summary>
-    Sub Pump(ByVal milliseconds As Integer)
+    ''' <summary>Lets the form's timers and posted work run for at most the given time, or until done.</summary>
+    Sub Pump(ByVal milliseconds As Integer, Optional ByVal done As Func(Of Boolean) = Nothing)
         Dim until As Date = Date.Now.AddMilliseconds(milliseconds)
-        While Date.Now < until
+        While Date.Now < until AndAlso (done Is Nothing OrElse Not done())
             Application.DoEvents()
             Thread.Sleep(20)
         End While

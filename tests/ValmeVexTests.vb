@@ -8,13 +8,7 @@ Imports System.Net.Sockets
 Public Class ValmeVexTests
     Implements IDisposable
 
-    Private ReadOnly bin As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "bin"))
-    Private ReadOnly agent As Process
-
-    Public Sub New()
-        agent = Process.Start(New ProcessStartInfo("mono", "ValmeVex.exe") With {.WorkingDirectory = bin, .UseShellExecute = False, .RedirectStandardOutput = True})
-        Assert.True(Xdo.WaitFor(Function() Xdo.Windows().Contains("Locked")), "the lock screen shows at start")
-    End Sub
+    Private ReadOnly agent As Process = Xdo.StartValmeVex()
 
     Private Function Send(ByVal command As String) As String
         Using client As New TcpClient(Net.Dns.GetHostName(), 63000), stream As NetworkStream = client.GetStream()
@@ -26,8 +20,7 @@ Public Class ValmeVexTests
     End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        If Not agent.HasExited Then agent.Kill()
-        Xdo.WaitFor(Function() Not Xdo.Windows().Contains("Locked"))
+        Xdo.StopValmeVex(agent)
     End Sub
 
     <Fact>

@@ -1,5 +1,19 @@
 ''' <summary>Reads and clicks the windows of a program running on the display (Mono gives each control a window named by its text).</summary>
 Friend NotInheritable Class Xdo
+    ''' <summary>Starts the built ValmeVex.exe from bin/ and waits for its lock screen.</summary>
+    Shared Function StartValmeVex() As Process
+        Dim bin As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "bin"))
+        Dim agent As Process = Process.Start(New ProcessStartInfo("mono", "ValmeVex.exe") With {.WorkingDirectory = bin, .UseShellExecute = False, .RedirectStandardOutput = True})
+        Assert.True(WaitFor(Function() Windows().Contains("Locked")), "the lock screen shows at start")
+        Return agent
+    End Function
+
+    ''' <summary>Ends ValmeVex and waits until its windows are gone.</summary>
+    Shared Sub StopValmeVex(ByVal agent As Process)
+        If Not agent.HasExited Then agent.Kill()
+        WaitFor(Function() Not Windows().Contains("Locked"))
+    End Sub
+
     Shared Function Windows() As List(Of String)
         Return Run("search --onlyvisible --name . getwindowname %@")
     End Function
