@@ -55,6 +55,11 @@ Friend Module UI
                             ElseIf f.Modal Then
                                 ' A window the program opens as a dialog is noted as [name]; OnDialog may work it, else it is closed.
                                 opened.Add(f)
+                                Dim hidden As EventHandler = Sub()
+                                                                 opened.Remove(f)
+                                                                 RemoveHandler f.VisibleChanged, hidden
+                                                             End Sub
+                                AddHandler f.VisibleChanged, hidden
                                 shown.Add("[" & f.Name & "]")
                                 Dim work As Action(Of Form) = If(OnDialog, Sub(d) d.Close())
                                 f.BeginInvoke(Sub() work(f))

@@ -141,7 +141,7 @@ Public Class WelreLorTests
     End Sub
 
     <Fact>
-    Public Sub RemoteButtonsOfAPcGetValmeVexsAnswer()
+    Public Sub RemoteButtonsAndAScheduledStopOfAPcGetValmeVexsAnswer()
         Query(db, "UPDATE TIPAdd SET IPAdd = '127.0.0.1' WHERE PCNo = 'PC-01'")
         Dim agent As Process = Xdo.StartValmeVex()
         Try
@@ -154,11 +154,237 @@ Public Class WelreLorTests
                         Dim count As Integer = Shown.Count
                         Pump(3000, Function() Shown.Count > count)
                     Next
-                    Assert.Equal({"PC-1 Screen Unlocked!", "PC-1 Screen Locked!", "PC-1 Warning Sent!", "PC-1 Program Blocker Running!"}, Shown)
+                    Click(pc.btnStart)
+                    pc.chkToStop.Checked = True
+                    pc.dtpPrepaid.Value = Now.AddSeconds(2)
+                    Pump(6000, Function() Not pc.booActive AndAlso Shown.Count = 5)
+                    Assert.False(pc.booActive)
+                    Assert.Equal({"PC-1 Screen Unlocked!", "PC-1 Screen Locked!", "PC-1 Warning Sent!", "PC-1 Program Blocker Running!", "PC-1 Screen Locked!"}, Shown)
                 End Sub)
         Finally
             Process.Start("pkill", "-f Blocker.exe").WaitForExit()
             Xdo.StopValmeVex(agent)
         End Try
+    End Sub
+
+    <Fact>
+    Public Sub UnlimitedListStartsChargesSavesAndStopsItsPcs()
+        Query(db, "INSERT INTO TPC (TID, PCNo, IPAdd, Status, StartTime, Charge, Paid) VALUES ('a', 'PC-A', '127.0.0.1', 'Vacant', '00:00', '0', '0')")
+        Run(Sub()
+                App.Forms.MDIMain.ToolUser.Text = "jallera"
+                Dim list = App.Forms.frmPCListMulti
+                list.Show()
+                list.lv.Items(0).Selected = True
+                Fire(list.lv, "OnClick")
+                Click(list.btnStart)
+                Assert.Equal("Occupied", list.lv.Items(0).SubItems(2).Text)
+            End Sub)
+        Query(db, "UPDATE TPC SET StartTime = '" & Format(Now.AddMinutes(-10), "HH:mm") & "'")
+        Run(Sub()
+                Dim list = App.Forms.frmPCListMulti
+                list.Show()
+                Assert.Equal({"10 min", FormatCurrency(10)}, {list.lv.Items(0).SubItems(4).Text, list.lv.Items(0).SubItems(5).Text})
+                Assert.Equal({"PC-A"}, Items(list.LBox))
+                list.lv.Items(0).Selected = True
+                Fire(list.lv, "OnClick")
+                list.txtPaid.Text = "10"
+                Fire(list.txtPaid, "OnLostFocus")
+                Click(list.btnSave)
+                Assert.Empty(Items(list.LBox))
+                Click(list.btnStop)
+                Assert.Equal("Vacant", list.lv.Items(0).SubItems(2).Text)
+                Assert.Equal({"Information has been saved.", "Sure to stop PC-A?"}, Shown)
+            End Sub, DialogResult.OK, DialogResult.Yes)
+    End Sub
+
+    <Fact>
+    Public Sub CollectionsAreSavedWithTheirItems()
+        Run(Sub()
+                Dim coll = App.Forms.frmCollection
+                coll.Show()
+                OnDialog = Sub(dialog)
+                               Dim item = App.Forms.frmCollectionItem
+                               For Each name As String In {"Printing", "Snacks"}
+                                   item.txtItem.Text = name
+                                   Click(item.btnAdd)
+                               Next
+                               item.lst.SelectedItem = "Snacks"
+                               Click(item.btnDel)
+                               Click(item.btnClose)
+                           End Sub
+                Click(coll.btnAdd)
+                Pump(2000, Function() Not App.Forms.frmCollectionItem.Visible)
+                Assert.Equal({"Printing"}, coll.cboCollItem.Items.Cast(Of Object).Select(Function(i) i.ToString()))
+                coll.cboCollItem.Text = "Printing"
+                coll.txtAmt.Text = ""
+                Click(coll.btnOK)
+                coll.txtAmt.Text = "ten"
+                Fire(coll.txtAmt, "OnLostFocus")
+                coll.txtAmt.Text = "25"
+                Fire(coll.txtAmt, "OnLostFocus")
+                Click(coll.btnOK)
+                Assert.Equal({"[frmCollectionItem]", "Sure to delete?", "Enter the Amount.", "Enter number only", "Sure to update to reports?"}, Shown)
+            End Sub, DialogResult.Yes, DialogResult.OK, DialogResult.OK, DialogResult.Yes)
+        Assert.Equal({"Printing|" & Now.Year & "|" & FormatCurrency(25)}, Query(db, "SELECT ColItem, ColYear, ColAmt FROM TCollection"))
+    End Sub
+
+    <Fact>
+    Public Sub BillsAreSavedAndIncomeSubtractsThemFromCollectionsByYearAndForAll()
+        Query(db, "INSERT INTO TCollection (TID, ColItem, ColYear, ColAmt) VALUES ('c1', 'Printing', '" & Now.Year & "', '" & FormatCurrency(1000) & "'), ('c2', 'Printing', '2001', '" & FormatCurrency(500) & "')")
+        Run(Sub()
+                Dim bill = App.Forms.frmBill
+                bill.Show()
+                bill.cboBillItem.Text = "Rent"
+                bill.txtAmt.Text = ""
+                Click(bill.btnOK)
+                bill.txtAmt.Text = "lots"
+                bill.txtNote.Select()
+                Fire(bill.txtAmt, "OnLostFocus")
+                For Each amount As String In {"300", "1200.5"}
+                    bill.txtAmt.Text = amount
+                    Fire(bill.txtAmt, "OnLostFocus")
+                    Click(bill.btnOK)
+                Next
+                Assert.Equal({"Rent"}, bill.cboBillItem.Items.Cast(Of Object).Select(Function(i) i.ToString()))
+                Assert.Equal({"Enter the Amount.", "Enter number only", "Sure to update to reports?", "Sure to update to reports?"}, Shown)
+                Dim pnl = App.Forms.frmReportPNL
+                pnl.Show()
+                Click(pnl.btnView)
+                Assert.Equal({FormatCurrency(1000), FormatCurrency(1500.5), FormatCurrency(-500.5)}, {pnl.lblColl.Text, pnl.lblBill.Text, pnl.lblIncome.Text})
+                Click(pnl.btnViewAll)
+                Assert.Equal({FormatCurrency(1500), FormatCurrency(1500.5), FormatCurrency(-0.5)}, {pnl.lblColl.Text, pnl.lblBill.Text, pnl.lblIncome.Text})
+            End Sub, DialogResult.OK, DialogResult.OK, DialogResult.Yes, DialogResult.Yes)
+        Assert.Equal({"Rent|" & Now.Year & "|" & FormatCurrency(300), "Rent|" & Now.Year & "|" & FormatCurrency(1200.5)}, Query(db, "SELECT BillItem, BillYear, BillAmt FROM TBill"))
+    End Sub
+
+    <Fact>
+    Public Sub AssetsAreSavedUnderCategoriesKeptInAssetCat()
+        Run(Sub()
+                Dim asset = App.Forms.frmAsset
+                asset.Show()
+                OnDialog = Sub(dialog)
+                               Dim cat = App.Forms.frmAssetCat
+                               For Each name As String In {"Furniture", "IT", "Old"}
+                                   cat.txtCat.Text = name
+                                   Click(cat.btnAdd)
+                               Next
+                               cat.lst.SelectedItem = "Old"
+                               Click(cat.btnDel)
+                               Click(cat.btnClose)
+                           End Sub
+                Click(asset.btnAdd)
+                Pump(2000, Function() Not App.Forms.frmAssetCat.Visible)
+                Assert.Equal({"Furniture", "IT"}, asset.cboAstCat.Items.Cast(Of Object).Select(Function(i) i.ToString()))
+                For Each saved As String() In {New String() {"Furniture", "Desk"}, New String() {"IT", "Router"}}
+                    asset.cboAstCat.SelectedItem = saved(0)
+                    asset.txtItem.Text = saved(1)
+                    Click(asset.btnOK)
+                Next
+            End Sub, DialogResult.Yes)
+        Assert.Equal({"Furniture|Desk", "IT|Router"}, Query(db, "SELECT AstCat, AstItem FROM TAsset"))
+    End Sub
+
+    <Fact>
+    Public Sub UsersAreAddedAndDeletedAndOnlyAdminsOpenReports()
+        Run(Sub()
+                Dim users = App.Forms.frmUserList
+                users.Show()
+                For Each user As String In {"ann", "bob"}
+                    users.txtUserName.Text = user
+                    users.txtPwd.Text = user & "pw"
+                    users.chkAdmin.Checked = (user = "bob")
+                    Click(users.btnAdd)
+                Next
+                Assert.Equal({"jallera", "ann", "bob"}, Items(users.lst))
+                LogIn("ann", "annpw")
+                Click(App.Forms.MDIMain.ToolRep)
+                LogIn("bob", "bobpw")
+                Click(App.Forms.MDIMain.ToolRep)
+                users.lst.SelectedItem = "ann"
+                Click(users.btnDel)
+                LogIn("ann", "annpw")
+                Assert.Equal({"[frmPCListMC]", "You are not authorised.", "[frmPCListMC]", "[frmReportList]", "Sure to delete ann?", "Access denied!!!"}, Shown)
+            End Sub, DialogResult.OK, DialogResult.Yes)
+    End Sub
+
+    <Fact>
+    Public Sub PasswordChangeNeedsTheOldOneAndAMatchingConfirmation()
+        Run(Sub()
+                For Each attempt As String() In {New String() {"wrong", "new", "new"}, New String() {"admin", "new", "other"}, New String() {"admin", "new", "new"}}
+                    Dim change = App.Forms.frmUserPwd
+                    change.txtUserName.Text = "jallera"
+                    change.Show()
+                    change.txtPwdOld.Text = attempt(0)
+                    change.txtPwdNew.Text = attempt(1)
+                    change.txtPwdConfirm.Text = attempt(2)
+                    Click(change.btnOK)
+                Next
+                LogIn("jallera", "admin")
+                LogIn("jallera", "new")
+                Assert.Equal({"Denied!!! Existing password not correct.", "Denied!!! New password and confirmation do not match.", "Password successfully changed.", "Access denied!!!", "[frmPCListMC]"}, Shown)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub LockStaysUntilTheUsersPasswordAndHelpShowsAbout()
+        Run(Sub()
+                App.Forms.MDIMain.ToolUser.Text = "jallera"
+                Dim lock = App.Forms.frmLock
+                lock.Show()
+                lock.Close()
+                lock.txtPwd.Text = "wrong"
+                Click(lock.btnUnlock)
+                Assert.True(lock.Visible)
+                lock.txtPwd.Text = "admin"
+                Click(lock.btnUnlock)
+                Assert.False(lock.Visible)
+                Click(App.Forms.MDIMain.ToolHelp)
+                Assert.Equal({"Access denied!!!", "[frmAbout]"}, Shown)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ResetDataEmptiesTheTransactionsForJalleraOnly()
+        Query(db, "INSERT INTO TPCUse (TID) VALUES ('u'); INSERT INTO TCollection (TID) VALUES ('c'); INSERT INTO TBill (TID) VALUES ('b')")
+        Run(Sub()
+                App.Forms.MDIMain.ToolUser.Text = "ann"
+                Click(App.Forms.MDIMain.ToolReset)
+                App.Forms.MDIMain.ToolUser.Text = "jallera"
+                Click(App.Forms.MDIMain.ToolReset)
+                Assert.Equal({"Only jallera user can reset data.", "This will reset all previous transaction data." & vbNewLine & "Sure to reset?", "Data cannot be recovered after reset!" & vbNewLine & "Confirm to reset?", "Data has been reset."}, Shown)
+            End Sub, DialogResult.OK, DialogResult.Yes, DialogResult.Yes)
+        Assert.Equal({"0"}, Query(db, "SELECT (SELECT COUNT(*) FROM TPCUse) + (SELECT COUNT(*) FROM TCollection) + (SELECT COUNT(*) FROM TBill)"))
+    End Sub
+
+    <Fact>
+    Public Sub EachReportShowsItsTableInTheOrderItsNameGives()
+        Query(db, "INSERT INTO TPCUse (PCNo, UseDate, UseDay) VALUES ('PC-02', '3/1/2026', 'Sunday'), ('PC-01', '12/5/2025', 'Friday'), ('PC-03', '2/2/2026', 'Monday');" &
+              "INSERT INTO TCollection (ColItem, ColDate) VALUES ('Late', 'Sunday, March 1, 2026'), ('Early', 'Friday, December 5, 2025');" &
+              "INSERT INTO TBill (BillItem, BillDate, BillAmt) VALUES ('Rent', 'Sunday, March 1, 2026', '5');" &
+              "INSERT INTO TAsset (AstCat, AstItem) VALUES ('IT', 'Router'), ('Furniture', 'Desk')")
+        Dim seen As New List(Of String)
+        Run(Sub()
+                App.Forms.MDIMain.ToolPackage.Text = "Limited"
+                OnDialog = Sub(dialog)
+                               If dialog.Name = "frmReportView" Then
+                                   Dim grid = App.Forms.frmReportView.dgv
+                                   seen.Add(dialog.Text & ": " & String.Join(" ", grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(2).Value.ToString())))
+                               ElseIf dialog.Name = "frmReportSort" Then
+                                   For Each sort As RadioButton In {App.Forms.frmReportSort.radDate, App.Forms.frmReportSort.radPC, App.Forms.frmReportSort.radDay}
+                                       sort.Checked = True
+                                       Click(App.Forms.frmReportSort.btnOK)
+                                   Next
+                               End If
+                               dialog.Close()
+                           End Sub
+                Dim list = App.Forms.frmReportList
+                list.Show()
+                For Each report As RadioButton In {list.radPCUsage, list.radCollection, list.radBill, list.radAsset}
+                    report.Checked = True
+                    Click(list.btnOK)
+                Next
+            End Sub)
+        Assert.Equal({"PC Usage: PC-01 PC-03 PC-02", "PC Usage By PC No: Friday Sunday Monday", "PC Usage By Day: PC-01 PC-03 PC-02",
+                      "Collection: Early Late", "Billing/Expense: 5", "Asset: Desk Router"}, seen)
     End Sub
 End Class
