@@ -3,17 +3,27 @@ Imports BlockerForms = Blocker.My.MyProject
 
 ''' <summary>Blocker's jobs, through its own forms, each on a fresh copy of its database.</summary>
 Public Class BlockerTests
+    Implements IDisposable
+
     Private ReadOnly db As String = FreshDatabase("001_Blocker/src/SytazaBlocker.sql", "SytazaBlocker.mdb")
 
     Public Sub New()
         modDB.DBPath = Path.GetDirectoryName(db) & "\SytazaBlocker.mdb;"
     End Sub
 
+    ''' <summary>The main window is made hidden; disposing it stops its blocking timer.</summary>
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Run(Sub() BlockerForms.Forms.frmMain = Nothing)
+    End Sub
+
     <Fact>
     Public Sub BlocksEveryListedProcessEachTickAndNamesIt()
-        Dim listed As Process = Process.Start("sleep", "60")
-        Dim other As Process = Process.Start("tail", "-f /dev/null")
-        Query(db, "INSERT INTO TBlock (ProgName) VALUES ('sleep')")
+        ' A program of its own name, so that no other process on the machine is on the list.
+        Dim target As String = Path.Combine(Path.GetDirectoryName(db), "blocktarget")
+        File.Copy("/bin/sleep", target)
+        Dim listed As Process = Process.Start(target, "60")
+        Dim other As Process = Process.Start("sleep", "60")
+        Query(db, "INSERT INTO TBlock (ProgName) VALUES ('blocktarget')")
         Dim shown = Run(Sub()
                             BlockerForms.Forms.frmPwd.Show()
                             Fire(BlockerForms.Forms.frmMain.Timer1, "OnTick")
@@ -21,7 +31,7 @@ Public Class BlockerTests
         Assert.True(listed.WaitForExit(5000))
         Assert.False(other.HasExited)
         other.Kill()
-        Assert.Contains("You do not have the permission to run this application. Consult the admin. (sleep)", shown)
+        Assert.Contains("You do not have the permission to run this application. Consult the admin. (blocktarget)", shown)
     End Sub
 
     <Fact>
