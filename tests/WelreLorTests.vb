@@ -38,6 +38,11 @@ Public Class WelreLorTests
                 LogIn("jallera", "admin", unlimited:=True)
                 Assert.Equal("Unlimited", App.Forms.MDIMain.ToolPackage.Text)
                 Assert.Equal("[frmPCListMulti]", Shown.Last())
+                OnDialog = Sub(dialog)
+                               If dialog.Name = "frmLogIn" Then LogIn("jallera", "admin") Else dialog.Close()
+                           End Sub
+                Click(App.Forms.MDIMain.ToolLogoff)
+                Assert.Equal({"[frmLogIn]", "[frmPCListMC]"}, Shown.Skip(Shown.Count - 2))
                 Click(App.Forms.MDIMain.ToolExit)
                 Assert.Equal("Sure to exit?", Shown.Last())
             End Sub, DialogResult.OK, DialogResult.OK, DialogResult.Cancel)
