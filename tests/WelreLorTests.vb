@@ -147,7 +147,7 @@ Public Class WelreLorTests
 
     <Fact>
     Public Sub RemoteButtonsAndAScheduledStopOfAPcGetValmeVexsAnswer()
-        Query(db, "UPDATE TIPAdd SET IPAdd = '127.0.0.1' WHERE PCNo = 'PC-01'")
+        Query(db, "UPDATE TIPAdd SET IPAdd = '127.0.0.1' WHERE PCNo = 'PC-01'; INSERT INTO TPC (TID, PCNo, IPAdd, Status, Charge, Paid) VALUES ('a', 'PC-A', '127.0.0.1', 'Vacant', '0', '0')")
         Dim agent As Process = Xdo.StartValmeVex()
         Try
             Run(Sub()
@@ -164,7 +164,13 @@ Public Class WelreLorTests
                     pc.dtpPrepaid.Value = Now.AddSeconds(2)
                     Pump(6000, Function() Not pc.booActive AndAlso Shown.Count = 5)
                     Assert.False(pc.booActive)
-                    Assert.Equal({"PC-1 Screen Unlocked!", "PC-1 Screen Locked!", "PC-1 Warning Sent!", "PC-1 Program Blocker Running!", "PC-1 Screen Locked!"}, Shown)
+                    Dim list = App.Forms.frmPCListMulti
+                    list.Show()
+                    list.lv.Items(0).Selected = True
+                    Fire(list.lv, "OnClick")
+                    Click(list.btnUnlock)
+                    Pump(3000, Function() Shown.Count = 6)
+                    Assert.Equal({"PC-1 Screen Unlocked!", "PC-1 Screen Locked!", "PC-1 Warning Sent!", "PC-1 Program Blocker Running!", "PC-1 Screen Locked!", "Screen Unlocked!"}, Shown)
                 End Sub)
         Finally
             Process.Start("pkill", "-f Blocker.exe").WaitForExit()
