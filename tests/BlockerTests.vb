@@ -47,7 +47,7 @@ Public Class BlockerTests
                 pwd.txtPwd.Text = "admin"
                 Click(pwd.btnOK)
                 Assert.True(BlockerForms.Forms.frmMain.Visible)
-                Assert.Equal({"notepad"}, BlockerForms.Forms.frmMain.lst.Items.Cast(Of Object).Select(Function(i) i.ToString()))
+                Assert.Equal({"notepad"}, Texts(BlockerForms.Forms.frmMain.lst.Items))
             End Sub)
     End Sub
 
@@ -73,31 +73,30 @@ Public Class BlockerTests
     Public Sub ManagerAddsBlocksUnblocksAndDeletesNamesAndTheMainListFollows()
         Run(Sub()
                 Dim manage = BlockerForms.Forms.frmManage
-                Dim items = Function(l As ListBox) l.Items.Cast(Of Object).Select(Function(i) i.ToString()).ToArray()
                 manage.Show()
                 Click(manage.btnAdd)
                 manage.txtName.Text = "blockme1"
                 Click(manage.btnAdd)
                 manage.txtName.Text = "blockme2"
                 Click(manage.btnAdd)
-                Assert.Equal({"blockme1", "blockme2"}, items(manage.lst))
+                Assert.Equal({"blockme1", "blockme2"}, Texts(manage.lst.Items))
                 manage.lst.SelectedItem = "blockme1"
                 Click(manage.btnRight)
                 manage.lst.SelectedItem = "blockme1"
                 Click(manage.btnRight)
-                Assert.Equal({"blockme1"}, items(manage.lstBlock))
+                Assert.Equal({"blockme1"}, Texts(manage.lstBlock.Items))
                 BlockerForms.Forms.frmMain.LoadList()
-                Assert.Equal({"blockme1"}, items(BlockerForms.Forms.frmMain.lst))
+                Assert.Equal({"blockme1"}, Texts(BlockerForms.Forms.frmMain.lst.Items))
                 manage.lstBlock.SelectedIndex = 0
                 Click(manage.btnLeft)
-                Assert.Empty(items(manage.lstBlock))
+                Assert.Empty(Texts(manage.lstBlock.Items))
                 Click(manage.btnAddAll)
-                Assert.Equal({"blockme1", "blockme2"}, items(manage.lstBlock))
+                Assert.Equal({"blockme1", "blockme2"}, Texts(manage.lstBlock.Items))
                 Click(manage.btnDelAll)
-                Assert.Empty(items(manage.lstBlock))
+                Assert.Empty(Texts(manage.lstBlock.Items))
                 manage.lst.SelectedItem = "blockme2"
                 Click(manage.btnRemove)
-                Assert.Equal({"blockme1"}, items(manage.lst))
+                Assert.Equal({"blockme1"}, Texts(manage.lst.Items))
                 Assert.Equal({"Enter the process name.", "Item has already been selected.", "Sure to delete blockme2 ?"}, Shown)
             End Sub, DialogResult.OK, DialogResult.OK, DialogResult.Yes)
     End Sub

@@ -100,6 +100,11 @@ Friend Module UI
         End While
     End Sub
 
+    ''' <summary>The texts of a list's or a combo box's items.</summary>
+    Function Texts(ByVal items As IEnumerable) As String()
+        Return items.Cast(Of Object).Select(Function(i) i.ToString()).ToArray()
+    End Function
+
     ''' <summary>A new database file made from a program's schema, as its build makes it.</summary>
     Function FreshDatabase(ByVal schema As String, ByVal name As String) As String
         Dim dir As String = Path.Combine(Path.GetTempPath(), "tests-" & Guid.NewGuid().ToString("N"))

@@ -10,10 +10,6 @@ Public Class WelreLorTests
         Environment.CurrentDirectory = Path.GetDirectoryName(Path.GetDirectoryName(db))
     End Sub
 
-    Private Shared Function Items(ByVal list As ListBox) As String()
-        Return list.Items.Cast(Of Object).Select(Function(i) i.ToString()).ToArray()
-    End Function
-
     ''' <summary>Signs in through frmLogIn as a user does; the PC list it opens is noted and closed.</summary>
     Private Shared Sub LogIn(ByVal user As String, ByVal password As String, Optional ByVal unlimited As Boolean = False)
         Dim login = App.Forms.frmLogIn
@@ -195,13 +191,13 @@ Public Class WelreLorTests
                 Dim list = App.Forms.frmPCListMulti
                 list.Show()
                 Assert.Equal({"10 min", FormatCurrency(10)}, {list.lv.Items(0).SubItems(4).Text, list.lv.Items(0).SubItems(5).Text})
-                Assert.Equal({"PC-A"}, Items(list.LBox))
+                Assert.Equal({"PC-A"}, Texts(list.LBox.Items))
                 list.lv.Items(0).Selected = True
                 Fire(list.lv, "OnClick")
                 list.txtPaid.Text = "10"
                 Fire(list.txtPaid, "OnLostFocus")
                 Click(list.btnSave)
-                Assert.Empty(Items(list.LBox))
+                Assert.Empty(Texts(list.LBox.Items))
                 Click(list.btnStop)
                 Assert.Equal("Vacant", list.lv.Items(0).SubItems(2).Text)
                 Assert.Equal({"Information has been saved.", "Sure to stop PC-A?"}, Shown)
@@ -225,7 +221,7 @@ Public Class WelreLorTests
                            End Sub
                 Click(coll.btnAdd)
                 Pump(2000, Function() Not App.Forms.frmCollectionItem.Visible)
-                Assert.Equal({"Printing"}, coll.cboCollItem.Items.Cast(Of Object).Select(Function(i) i.ToString()))
+                Assert.Equal({"Printing"}, Texts(coll.cboCollItem.Items))
                 coll.cboCollItem.Text = "Printing"
                 coll.txtAmt.Text = ""
                 Click(coll.btnOK)
@@ -256,7 +252,7 @@ Public Class WelreLorTests
                     Fire(bill.txtAmt, "OnLostFocus")
                     Click(bill.btnOK)
                 Next
-                Assert.Equal({"Rent"}, bill.cboBillItem.Items.Cast(Of Object).Select(Function(i) i.ToString()))
+                Assert.Equal({"Rent"}, Texts(bill.cboBillItem.Items))
                 Assert.Equal({"Enter the Amount.", "Enter number only", "Sure to update to reports?", "Sure to update to reports?"}, Shown)
                 Dim pnl = App.Forms.frmReportPNL
                 pnl.Show()
@@ -285,7 +281,7 @@ Public Class WelreLorTests
                            End Sub
                 Click(asset.btnAdd)
                 Pump(2000, Function() Not App.Forms.frmAssetCat.Visible)
-                Assert.Equal({"Furniture", "IT"}, asset.cboAstCat.Items.Cast(Of Object).Select(Function(i) i.ToString()))
+                Assert.Equal({"Furniture", "IT"}, Texts(asset.cboAstCat.Items))
                 For Each saved As String() In {New String() {"Furniture", "Desk"}, New String() {"IT", "Router"}}
                     asset.cboAstCat.SelectedItem = saved(0)
                     asset.txtItem.Text = saved(1)
@@ -306,7 +302,7 @@ Public Class WelreLorTests
                     users.chkAdmin.Checked = (user = "bob")
                     Click(users.btnAdd)
                 Next
-                Assert.Equal({"jallera", "ann", "bob"}, Items(users.lst))
+                Assert.Equal({"jallera", "ann", "bob"}, Texts(users.lst.Items))
                 LogIn("ann", "annpw")
                 Click(App.Forms.MDIMain.ToolRep)
                 LogIn("bob", "bobpw")
