@@ -164,12 +164,7 @@ Namespace Global.System.Data.OleDb
 
         Public Function Fill(ByVal dataSet As DataSet) As Integer
             Dim table As DataTable = SelectCommand.Load()
-            If dataSet.Tables.Contains("Table") Then
-                dataSet.Tables("Table").Merge(table)
-            Else
-                table.TableName = "Table"
-                dataSet.Tables.Add(table)
-            End If
+            dataSet.Tables.Add(table)
             Return table.Rows.Count
         End Function
 
