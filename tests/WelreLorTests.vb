@@ -344,7 +344,7 @@ Public Class WelreLorTests
                 Assert.True(lock.Visible)
                 lock.txtPwd.Text = "admin"
                 Click(lock.btnUnlock)
-                Assert.False(lock.Visible)
+                Assert.True(lock.IsDisposed)
                 Click(App.Forms.MDIMain.ToolHelp)
                 Assert.Equal({"Access denied!!!", "[frmAbout]"}, Shown)
             End Sub)

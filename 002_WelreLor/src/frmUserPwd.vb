@@ -5,15 +5,7 @@ Public Class frmUserPwd
 
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
         '-- VERIFY EXISTING PASSWORD IS CORRECT
-        DBSet = New DataSet
-        DBAdapter = New OleDbDataAdapter
-        OpenDBConn()
-        DBAdapter.SelectCommand = New OleDbCommand("Select * from TUser Where UserName = ? AND Pwd = ?", DBConn)
-        DBAdapter.SelectCommand.Parameters.AddWithValue("@UserName", txtUserName.Text)
-        DBAdapter.SelectCommand.Parameters.AddWithValue("@Pwd", txtPwdOld.Text)
-        DBAdapter.Fill(DBSet)
-        CloseDBConn()
-        If DBSet.Tables(0).Rows.Count = 0 Then
+        If Not CheckUserPwd(txtUserName.Text, txtPwdOld.Text) Then
             MsgBox("Denied!!! Existing password not correct.")
             txtPwdOld.Focus()
             Exit Sub

@@ -37,6 +37,19 @@ Module modDBCon
         CloseDBConn()
     End Sub
 
+    'TRUE WHEN THE PASSWORD IS THE USER'S (frmUserPwd, frmLock)
+    Public Function CheckUserPwd(ByVal strUserName As String, ByVal strPwd As String) As Boolean
+        DBSet = New DataSet
+        DBAdapter = New OleDbDataAdapter
+        OpenDBConn()
+        DBAdapter.SelectCommand = New OleDbCommand("Select * from TUser Where UserName = ? AND Pwd = ?", DBConn)
+        DBAdapter.SelectCommand.Parameters.AddWithValue("@UserName", strUserName)
+        DBAdapter.SelectCommand.Parameters.AddWithValue("@Pwd", strPwd)
+        DBAdapter.Fill(DBSet)
+        CloseDBConn()
+        Return DBSet.Tables(0).Rows.Count > 0
+    End Function
+
     'EMPTIES THE TRANSACTION DATA: PC sessions, collections and bills
     Public Sub ResetData()
         OpenDBConn()
