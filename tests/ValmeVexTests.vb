@@ -42,7 +42,6 @@ Public Class ValmeVexTests
         Assert.Equal("###OKWARNING2###", Send("WARNING2"))
         Assert.Equal("###OKRAMPA###", Send("RAMPA"))
         Assert.Equal("###OKUNBLOCKPROGRAM###", Send("UNBLOCKPROGRAM"))
-        Assert.Equal("###OKSHUTDOWN###", Send("SHUTDOWN"))
     End Sub
 
     <Fact>

@@ -11,6 +11,7 @@ Friend NotInheritable Class Xdo
     ''' <summary>Ends ValmeVex and waits until its windows are gone.</summary>
     Shared Sub StopValmeVex(ByVal agent As Process)
         If Not agent.HasExited Then agent.Kill()
+        agent.WaitForExit()
         WaitFor(Function() Not Windows().Contains("Locked"))
     End Sub
 
