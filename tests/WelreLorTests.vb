@@ -23,24 +23,30 @@ Public Class WelreLorTests
 
     <Fact>
     Public Sub LoginChecksTheUserAndOpensThePcListOfThePackage()
+        Dim unlimited As Boolean = False
         Run(Sub()
-                LogIn("jallera", "wrong")
-                Assert.Equal({"Access denied!!!"}, Shown)
-                Click(App.Forms.frmLogIn.btnOK)
-                LogIn("jallera", "admin")
+                OnDialog = Sub(dialog)
+                               If dialog.Name = "frmLogIn" Then
+                                   LogIn("jallera", "wrong")
+                                   LogIn("jallera", "admin", unlimited)
+                               ElseIf dialog.Name = "frmCollection" Then
+                                   Click(App.Forms.frmCollection.btnClose)
+                               Else
+                                   dialog.Close()
+                               End If
+                           End Sub
+                ' MDIMain's own start: its Load opens the login as a dialog.
+                App.Forms.MDIMain.Show()
                 Assert.Equal("jallera", App.Forms.MDIMain.ToolUser.Text)
                 Assert.Equal("Limited", App.Forms.MDIMain.ToolPackage.Text)
-                Assert.Equal("[frmPCListMC]", Shown.Last())
-                LogIn("jallera", "admin", unlimited:=True)
-                Assert.Equal("Unlimited", App.Forms.MDIMain.ToolPackage.Text)
-                Assert.Equal("[frmPCListMulti]", Shown.Last())
-                OnDialog = Sub(dialog)
-                               If dialog.Name = "frmLogIn" Then LogIn("jallera", "admin") Else dialog.Close()
-                           End Sub
+                Assert.True(App.Forms.MDIMain.Enabled, "the main window takes input once the PC list is closed")
+                Click(App.Forms.MDIMain.Collection)
+                Assert.True(App.Forms.MDIMain.Enabled, "the main window takes input once a toolbar dialog is closed")
+                unlimited = True
                 Click(App.Forms.MDIMain.ToolLogoff)
-                Assert.Equal({"[frmLogIn]", "[frmPCListMC]"}, Shown.Skip(Shown.Count - 2))
+                Assert.Equal("Unlimited", App.Forms.MDIMain.ToolPackage.Text)
                 Click(App.Forms.MDIMain.ToolExit)
-                Assert.Equal("Sure to exit?", Shown.Last())
+                Assert.Equal({"[frmLogIn]", "Access denied!!!", "[frmPCListMC]", "[frmCollection]", "[frmLogIn]", "Access denied!!!", "[frmPCListMulti]", "Sure to exit?"}, Shown)
             End Sub, DialogResult.OK, DialogResult.OK, DialogResult.Cancel)
     End Sub
 
@@ -75,29 +81,36 @@ Public Class WelreLorTests
     End Sub
 
     <Fact>
-    Public Sub TransferMovesARunningSessionToAFreePc()
+    Public Sub TransferMovesARunningSessionToAFreePcAndClosesTheOldPcsWindow()
         Run(Sub()
-                Dim pc = App.Forms.frmPC1
-                pc.Show()
-                Click(pc.btnStart)
-                For second As Integer = 1 To 60
-                    Fire(pc.tmEnd, "OnTick")
-                Next
-                OnDialog = Sub(transfer)
-                               Dim t = App.Forms.frmTransfer
-                               Assert.False(t.radPC1.Enabled)
-                               t.radPC6.Checked = True
-                               Click(t.btnOK)
+                OnDialog = Sub(dialog)
+                               If dialog.Name = "frmPC1" Then
+                                   Dim pc = App.Forms.frmPC1
+                                   Click(pc.btnStart)
+                                   For second As Integer = 1 To 60
+                                       Fire(pc.tmEnd, "OnTick")
+                                   Next
+                                   Click(pc.btnTransfer)
+                                   ' A window the transfer left open is closed by the user, who writes its row again.
+                                   If pc.Visible Then Click(pc.btnClose)
+                               ElseIf dialog.Name = "frmTransfer" Then
+                                   Dim t = App.Forms.frmTransfer
+                                   Assert.False(t.radPC1.Enabled)
+                                   t.radPC6.Checked = True
+                                   Click(t.btnOK)
+                               End If
                            End Sub
-                Click(pc.btnTransfer)
-                Assert.False(pc.booActive)
+                ' The PC list opens each PC's window as a dialog.
+                App.Forms.frmPCListMC.Show()
+                Fire(App.Forms.frmPCListMC.pic1, "OnClick")
+                Assert.False(App.Forms.frmPC1.booActive)
                 Assert.True(App.Forms.frmPC6.booActive)
                 Assert.Equal("1", App.Forms.frmPC6.txtTraCharge.Text)
                 Assert.Equal(Drawing.Color.LawnGreen, App.Forms.frmPCListMC.pic1.BackColor)
                 Assert.Equal(Drawing.Color.Red, App.Forms.frmPCListMC.pic6.BackColor)
-                Assert.Equal({"[frmTransfer]", "Sure to transfer computer?"}, Shown)
+                Assert.Equal({"[frmPC1]", "[frmTransfer]", "Sure to transfer computer?"}, Shown)
             End Sub)
-        Assert.Equal({"PC-01", "PC-06"}, Query(db, "SELECT PCNo FROM TPCUse ORDER BY PCNo"))
+        Assert.Equal({"PC-01|", "PC-06|"}, Query(db, "SELECT PCNo, Duration FROM TPCUse ORDER BY PCNo"))
     End Sub
 
     <Fact>
@@ -225,6 +238,7 @@ Public Class WelreLorTests
                 coll.cboCollItem.Text = "Printing"
                 coll.txtAmt.Text = ""
                 Click(coll.btnOK)
+                coll.cboCollItem.Select()
                 coll.txtAmt.Text = "ten"
                 Fire(coll.txtAmt, "OnLostFocus")
                 coll.txtAmt.Text = "25"

@@ -82,6 +82,7 @@ Public Class frmBill
     End Sub
 
     Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
+        Me.Close()
         Me.Dispose()
     End Sub
 End Class

@@ -7,6 +7,8 @@ Public Class frmLock
 
     Private Sub btnUnlock_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUnlock.Click
         If CheckUserPwd(MDIMain.ToolUser.Text, txtPwd.Text) Then
+            RemoveHandler Me.FormClosing, AddressOf frmLock_FormClosing
+            Me.Close()
             Me.Dispose()
         Else
             txtPwd.Clear()

@@ -108,6 +108,8 @@ Public Class frmLogIn
             MDIMain.ToolPackage.Text = "Limited"
             frmPCListMC.ShowDialog()
         End If
+        RemoveHandler Me.FormClosing, AddressOf frmLogIn_FormClosing
+        Me.Close()
         Me.Dispose()
         DBCommand.Dispose()
         CloseDBConn()

@@ -26,6 +26,7 @@ Public Class frmRate
     End Sub
 
     Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
+        Me.Close()
         Me.Dispose()
     End Sub
 End Class

@@ -94,6 +94,7 @@ Public Class frmReportPNL
     End Sub
 
     Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
+        Me.Close()
         Me.Dispose()
     End Sub
 

@@ -14,6 +14,8 @@ Public Class frmTransfer
         End If
 
         'To stop old computer
+        ' Its window can be closed only once this dialog is closed.
+        Me.Close()
         If lblPC.Text = "PC-01" Then
             ' If lblPC matches none of the names below, no old station is stopped, but a selected
             ' one is still started.
@@ -185,6 +187,7 @@ Public Class frmTransfer
 
     Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
         ' Cancel stops and starts nothing, so the session stays on its original station.
+        Me.Close()
         Me.Dispose()
 
     End Sub

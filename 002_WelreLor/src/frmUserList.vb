@@ -54,6 +54,7 @@ Public Class frmUserList
     End Sub
 
     Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
+        Me.Close()
         Me.Dispose()
     End Sub
 End Class

@@ -25,10 +25,12 @@ Public Class frmUserPwd
         DBCommand.ExecuteNonQuery()
         CloseDBConn()
         MsgBox("Password successfully changed.")
+        Me.Close()
         Me.Dispose()
     End Sub
 
     Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
+        Me.Close()
         Me.Dispose()
     End Sub
 End Class
