@@ -121,10 +121,12 @@ Public Class WelreLorTests
                 ip.Show()
                 Assert.Equal(11, ip.lv.Items.Count)
                 Assert.False(ip.btnNew.Enabled)
-                ip.lv.Items(5).Selected = True
+                ip.lv.Items(2).Selected = True
                 Fire(ip.lv, "OnClick")
+                ' The selection moves to the next row by the keyboard: no click.
+                ip.lv.Items(3).Selected = True
                 Click(ip.btnEdit)
-                ip.txtIPAdd.Text = "127.0.0.6"
+                ip.txtIPAdd.Text = "127.0.0.4"
                 Click(ip.btnSave)
                 ip.Dispose()
                 App.Forms.MDIMain.ToolPackage.Text = "Unlimited"
@@ -150,7 +152,7 @@ Public Class WelreLorTests
                 Click(ip.btnDel)
                 Assert.Equal({"Sure to delete?"}, Shown)
             End Sub, DialogResult.Yes)
-        Assert.Equal({"PC-06|127.0.0.6"}, Query(db, "SELECT PCNo, IPAdd FROM TIPAdd WHERE IPAdd <> ''"))
+        Assert.Equal({"PC-03|", "PC-04|127.0.0.4"}, Query(db, "SELECT PCNo, IPAdd FROM TIPAdd WHERE PCNo IN ('PC-03', 'PC-04') OR IPAdd <> '' ORDER BY PCNo"))
         Assert.Equal({"PC-B|127.0.0.3|Vacant"}, Query(db, "SELECT PCNo, IPAdd, Status FROM TPC"))
     End Sub
 

@@ -33,6 +33,7 @@ Partial Class frmAsset
         '
         'Label1
         '
+        Me.Label1.AutoSize = True
         Me.Label1.Location = New System.Drawing.Point(30, 37)
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(110, 13)
@@ -54,6 +55,7 @@ Partial Class frmAsset
         '
         'Label2
         '
+        Me.Label2.AutoSize = True
         Me.Label2.Location = New System.Drawing.Point(30, 70)
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(110, 13)
@@ -67,6 +69,7 @@ Partial Class frmAsset
         '
         'Label3
         '
+        Me.Label3.AutoSize = True
         Me.Label3.Location = New System.Drawing.Point(30, 103)
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(110, 13)
@@ -74,12 +77,15 @@ Partial Class frmAsset
         '
         'dtpAstDate
         '
+        Me.dtpAstDate.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.dtpAstDate.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
         Me.dtpAstDate.Location = New System.Drawing.Point(147, 99)
         Me.dtpAstDate.Name = "dtpAstDate"
         Me.dtpAstDate.Size = New System.Drawing.Size(228, 20)
         '
         'Label4
         '
+        Me.Label4.AutoSize = True
         Me.Label4.Location = New System.Drawing.Point(30, 136)
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(110, 13)
@@ -94,6 +100,7 @@ Partial Class frmAsset
         '
         'Label5
         '
+        Me.Label5.AutoSize = True
         Me.Label5.Location = New System.Drawing.Point(30, 169)
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(110, 13)

@@ -30,6 +30,7 @@ Partial Class frmBill
         '
         'Label1
         '
+        Me.Label1.AutoSize = True
         Me.Label1.Location = New System.Drawing.Point(30, 37)
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(110, 13)
@@ -43,6 +44,7 @@ Partial Class frmBill
         '
         'Label2
         '
+        Me.Label2.AutoSize = True
         Me.Label2.Location = New System.Drawing.Point(30, 70)
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(110, 13)
@@ -50,12 +52,15 @@ Partial Class frmBill
         '
         'dtpBillDate
         '
+        Me.dtpBillDate.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.dtpBillDate.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
         Me.dtpBillDate.Location = New System.Drawing.Point(147, 66)
         Me.dtpBillDate.Name = "dtpBillDate"
         Me.dtpBillDate.Size = New System.Drawing.Size(228, 20)
         '
         'Label3
         '
+        Me.Label3.AutoSize = True
         Me.Label3.Location = New System.Drawing.Point(30, 103)
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(110, 13)
@@ -70,6 +75,7 @@ Partial Class frmBill
         '
         'Label4
         '
+        Me.Label4.AutoSize = True
         Me.Label4.Location = New System.Drawing.Point(30, 136)
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(110, 13)

@@ -127,6 +127,7 @@ Public Class frmIPMgmt
 
             txtPCNo.Text = lv.SelectedItems(0).SubItems(0).Text
             txtIPAdd.Text = lv.SelectedItems(0).SubItems(1).Text
+            txtTID.Text = lv.SelectedItems(0).SubItems(2).Text
         End If
         btnNew.Enabled = False
         btnEdit.Enabled = False

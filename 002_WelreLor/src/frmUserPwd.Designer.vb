@@ -21,6 +21,7 @@ Partial Class frmUserPwd
         '
         'Label1
         '
+        Me.Label1.AutoSize = True
         Me.Label1.Location = New System.Drawing.Point(12, 15)
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(120, 13)
@@ -35,6 +36,7 @@ Partial Class frmUserPwd
         '
         'Label2
         '
+        Me.Label2.AutoSize = True
         Me.Label2.Location = New System.Drawing.Point(12, 41)
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(120, 13)
@@ -49,6 +51,7 @@ Partial Class frmUserPwd
         '
         'Label3
         '
+        Me.Label3.AutoSize = True
         Me.Label3.Location = New System.Drawing.Point(12, 67)
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(120, 13)
@@ -63,6 +66,7 @@ Partial Class frmUserPwd
         '
         'Label4
         '
+        Me.Label4.AutoSize = True
         Me.Label4.Location = New System.Drawing.Point(12, 93)
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(120, 13)
