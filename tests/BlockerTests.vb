@@ -17,21 +17,33 @@ Public Class BlockerTests
     End Sub
 
     <Fact>
-    Public Sub BlocksEveryListedProcessEachTickAndNamesIt()
+    Public Sub BlocksEveryListedProcessEverySecondAndNamesIt()
         ' A program of its own name, so that no other process on the machine is on the list.
         Dim target As String = Path.Combine(Path.GetDirectoryName(db), "blocktarget")
         File.Copy("/bin/sleep", target)
-        Dim listed As Process = Process.Start(target, "60")
         Dim other As Process = Process.Start("sleep", "60")
         Query(db, "INSERT INTO TBlock (ProgName) VALUES ('blocktarget')")
-        Dim shown = Run(Sub()
+        Dim first As Process = Process.Start(target, "60")
+        ' The program is started again once the first is killed, while the first message is held open.
+        Dim second As Process = Nothing
+        Dim again As New Threading.Thread(Sub()
+                                              first.WaitForExit()
+                                              second = Process.Start(target, "60")
+                                          End Sub)
+        again.Start()
+        Dim until As Date = Date.Now.AddSeconds(6)
+        Dim killedWhileOpen As Boolean
+        Dim messages = Run(Sub()
+                            Hold = Function() Date.Now < until
                             BlockerForms.Forms.frmPwd.Show()
-                            Fire(BlockerForms.Forms.frmMain.Timer1, "OnTick")
+                            Pump(5000, Function() second IsNot Nothing AndAlso second.HasExited)
+                            killedWhileOpen = second IsNot Nothing AndAlso second.HasExited AndAlso Date.Now < until
+                            Pump(8000, Function() Shown.Count = 2)
                         End Sub)
-        Assert.True(listed.WaitForExit(5000))
+        Assert.True(killedWhileOpen, "the second start is killed while the first message is open")
         Assert.False(other.HasExited)
         other.Kill()
-        Assert.Contains("You do not have the permission to run this application. Consult the admin. (blocktarget)", shown)
+        Assert.Equal(Enumerable.Repeat("You do not have the permission to run this application. Consult the admin. (blocktarget)", 2), messages)
     End Sub
 
     <Fact>
@@ -103,22 +115,30 @@ Public Class BlockerTests
 
     <Fact>
     Public Sub HidesToTheTrayAndComesBackThroughThePasswordWindow()
-        Run(Sub()
-                Dim pwd = BlockerForms.Forms.frmPwd
-                Dim main = BlockerForms.Forms.frmMain
-                pwd.Show()
-                pwd.txtPwd.Text = "admin"
-                Click(pwd.btnOK)
-                Click(main.btnClose)
-                Assert.False(main.Visible)
-                Assert.True(pwd.nti.Visible)
-                Fire(pwd.nti, "OnClick")
-                Assert.True(pwd.Visible)
-                pwd.txtPwd.Text = "admin"
-                Click(pwd.btnOK)
-                Assert.True(main.Visible)
-                Click(main.btnExit)
-                Assert.Equal({"Blocker will stop monitoring if you exit. Sure to exit?"}, Shown)
-            End Sub, DialogResult.Cancel)
+        ' A tray host on the display: the tray icon docks in its panel and takes the click there.
+        Dim tray As Process = Process.Start("trayer", "--edge top --align left --widthtype pixel --width 100 --height 30")
+        Try
+            Assert.True(Xdo.WaitFor(Function() Xdo.Windows().Contains("panel")), "the tray host runs")
+            Run(Sub()
+                    Dim pwd = BlockerForms.Forms.frmPwd
+                    Dim main = BlockerForms.Forms.frmMain
+                    pwd.Show()
+                    pwd.txtPwd.Text = "admin"
+                    Click(pwd.btnOK)
+                    Click(main.btnClose)
+                    Assert.False(main.Visible)
+                    Pump(1000)
+                    Xdo.Click("panel")
+                    Pump(3000, Function() pwd.Visible)
+                    Assert.True(pwd.Visible, "the tray icon's click shows the password window")
+                    pwd.txtPwd.Text = "admin"
+                    Click(pwd.btnOK)
+                    Assert.True(main.Visible)
+                    Click(main.btnExit)
+                    Assert.Equal({"Blocker will stop monitoring if you exit. Sure to exit?"}, Shown)
+                End Sub, DialogResult.Cancel)
+        Finally
+            tray.Kill()
+        End Try
     End Sub
 End Class

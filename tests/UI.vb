@@ -14,6 +14,9 @@ Friend Module UI
     ''' <summary>Set by a test to work a dialog the program opens (it must close it); Run clears it.</summary>
     Public OnDialog As Action(Of Form)
 
+    ''' <summary>Set by a test to keep the message boxes open while it returns True; Run clears it.</summary>
+    Public Hold As Func(Of Boolean)
+
     Private uiControl As Control
 
     ''' <summary>
@@ -48,6 +51,7 @@ Friend Module UI
                             If opened.Contains(f) OrElse Not f.Visible Then Continue For
                             ' Each box is answered on its own thread (a program may show one from a worker thread).
                             If f.GetType().Name = "MessageBoxForm" Then
+                                If Hold IsNot Nothing AndAlso Hold() Then Continue For
                                 opened.Add(f)
                                 shown.Add(CStr(f.GetType().GetField("msgbox_text", Hidden).GetValue(f)))
                                 Dim answer As DialogResult = If(queue.Count > 0, queue.Dequeue(), DialogResult.OK)
@@ -78,6 +82,7 @@ Friend Module UI
                 Next
             End Sub)
         OnDialog = Nothing
+        Hold = Nothing
         If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
         Return shown
     End Function

@@ -47,9 +47,7 @@ Public Class ValmeVexTests
     <Fact>
     Public Sub BlockprogramStartsBlockerFromItsFolder()
         Assert.Equal("###OKBLOCKPROGRAM###", Send("BLOCKPROGRAM"))
-        Dim started As Boolean = Xdo.WaitFor(Function() Xdo.Windows().Contains("Login"))
-        Process.Start("pkill", "-f Blocker.exe").WaitForExit()
-        Assert.True(started, "Blocker's password window shows")
+        Assert.True(Xdo.WaitFor(Function() Xdo.Windows().Contains("Login")), "Blocker's password window shows")
     End Sub
 
     <Fact>

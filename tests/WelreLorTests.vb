@@ -184,7 +184,6 @@ Public Class WelreLorTests
                     Assert.Equal({"PC-1 Screen Unlocked!", "PC-1 Screen Locked!", "PC-1 Warning Sent!", "PC-1 Program Blocker Running!", "PC-1 Screen Locked!", "Screen Unlocked!"}, Shown)
                 End Sub)
         Finally
-            Process.Start("pkill", "-f Blocker.exe").WaitForExit()
             Xdo.StopValmeVex(agent)
         End Try
     End Sub

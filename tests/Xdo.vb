@@ -8,8 +8,9 @@ Friend NotInheritable Class Xdo
         Return agent
     End Function
 
-    ''' <summary>Ends ValmeVex and waits until its windows are gone.</summary>
+    ''' <summary>Ends the Blocker this ValmeVex started (its child), then ValmeVex, and waits until its windows are gone.</summary>
     Shared Sub StopValmeVex(ByVal agent As Process)
+        Process.Start("pkill", "-P " & agent.Id & " -f Blocker.exe").WaitForExit()
         If Not agent.HasExited Then agent.Kill()
         agent.WaitForExit()
         WaitFor(Function() Not Windows().Contains("Locked"))

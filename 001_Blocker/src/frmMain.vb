@@ -109,7 +109,9 @@ Public Class frmMain
                     Try
                         p.Kill()
 
-                        MsgBox("You do not have the permission to run this application. Consult the admin. " & "(" & getnametouseforblocking & ")", MsgBoxStyle.Information, )
+                        ' The message shows on a thread of its own, so that Timer1 goes on blocking while it is open.
+                        Dim message As String = "You do not have the permission to run this application. Consult the admin. " & "(" & getnametouseforblocking & ")"
+                        Call New Threading.Thread(Sub() MsgBox(message, MsgBoxStyle.Information, )).Start()
 
                         ' Leaves the loop after the first instance is killed, so one warning is
                         ' shown per name per tick; further instances of the same name are caught
