@@ -34,12 +34,12 @@ Public Class BlockerTests
         Dim until As Date = Date.Now.AddSeconds(6)
         Dim killedWhileOpen As Boolean
         Dim messages = Run(Sub()
-                            Hold = Function() Date.Now < until
-                            BlockerForms.Forms.frmPwd.Show()
-                            Pump(5000, Function() second IsNot Nothing AndAlso second.HasExited)
-                            killedWhileOpen = second IsNot Nothing AndAlso second.HasExited AndAlso Date.Now < until
-                            Pump(8000, Function() Shown.Count = 2)
-                        End Sub)
+                               Hold = Function() Date.Now < until
+                               BlockerForms.Forms.frmPwd.Show()
+                               Pump(5000, Function() second IsNot Nothing AndAlso second.HasExited)
+                               killedWhileOpen = second IsNot Nothing AndAlso second.HasExited AndAlso Date.Now < until
+                               Pump(8000, Function() Shown.Count = 2)
+                           End Sub)
         Assert.True(killedWhileOpen, "the second start is killed while the first message is open")
         Assert.False(other.HasExited)
         other.Kill()
