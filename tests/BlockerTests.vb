@@ -66,17 +66,29 @@ Public Class BlockerTests
     <Fact>
     Public Sub ChangePasswordNeedsTheOldOneAndAMatchingConfirmation()
         Run(Sub()
-                Dim change = BlockerForms.Forms.frmPwdChange
-                change.Show()
-                change.txtPwdOld.Text = "wrong"
-                Click(change.btnOK)
-                change.txtPwdOld.Text = "admin"
-                change.txtPwdNew.Text = "secret"
-                change.txtPwdConfirm.Text = "other"
-                Click(change.btnOK)
-                change.txtPwdConfirm.Text = "secret"
-                Click(change.btnOK)
-                Assert.Equal({"Denied!!! Existing password not correct.", "Denied!!! New password and confirmation do not match.", "Password successfully changed."}, Shown)
+                OnDialog = Sub(dialog)
+                               Dim change = BlockerForms.Forms.frmPwdChange
+                               change.txtPwdOld.Text = "wrong"
+                               Click(change.btnOK)
+                               change.txtPwdOld.Text = "admin"
+                               change.txtPwdNew.Text = "secret"
+                               change.txtPwdConfirm.Text = "other"
+                               Click(change.btnOK)
+                               change.txtPwdConfirm.Text = "secret"
+                               Click(change.btnOK)
+                           End Sub
+                Dim pwd = BlockerForms.Forms.frmPwd
+                pwd.Show()
+                ' The password window's link opens the change as a dialog; the tray icon's click brings the window back.
+                Pump(1000)
+                Xdo.Click("Change Password")
+                Pump(5000, Function() Shown.Contains("Password successfully changed."))
+                Fire(pwd.nti, "OnClick")
+                Assert.True(pwd.Enabled, "the password window takes input after the change")
+                pwd.txtPwd.Text = "secret"
+                Click(pwd.btnOK)
+                Assert.True(BlockerForms.Forms.frmMain.Visible)
+                Assert.Equal({"[frmPwdChange]", "Denied!!! Existing password not correct.", "Denied!!! New password and confirmation do not match.", "Password successfully changed."}, Shown)
             End Sub)
         Assert.Equal({"secret"}, Query(db, "SELECT Pwd FROM TGen WHERE TID = '1'"))
     End Sub

@@ -22,6 +22,7 @@ Public Class frmPwdChange
         '-- VERIFY EXISTING PASSWORD MATCH
         UpdateInfo()
         MsgBox("Password successfully changed.")
+        Me.Close()
         Me.Dispose()
     End Sub
 
