@@ -35,6 +35,9 @@ Public Class ValmeVexTests
 
     <Fact>
     Public Sub WarningsAndPopInShowTheirWindowsAndEveryOtherCommandAnswers()
+        ' A client that resets its connection before it sends a line leaves the agent serving the next one.
+        Using dropped As New TcpClient(Net.Dns.GetHostName(), 63000) With {.LingerState = New LingerOption(True, 0)}
+        End Using
         Assert.Equal("###OKWARNING1###", Send("WARNING1"))
         Assert.True(Xdo.WaitFor(Function() Xdo.Windows().Contains("Warning")))
         Assert.Equal("###OKPOPIN###", Send("POPIN"))

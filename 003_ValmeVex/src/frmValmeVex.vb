@@ -178,86 +178,93 @@ Public Class frmValmeVex
                 End If
 
                 Dim client As TcpClient = listener.AcceptTcpClient()
-                Dim networkStream As NetworkStream = client.GetStream()
-                Dim reader As New StreamReader(networkStream)
+                Try
+                    Dim networkStream As NetworkStream = client.GetStream()
+                    Dim reader As New StreamReader(networkStream)
 
-                Dim RCD As String = reader.ReadLine()
+                    Dim RCD As String = reader.ReadLine()
+                    ' An unknown command, or none, is answered with an empty line, not an earlier reply.
+                    returnedData = ""
 
-                If RCD = "###SHUTDOWN###" Then
-                    trShutdown = New Thread(AddressOf shutdown)
-                    trShutdown.Start()
-                    returnedData = "###OKSHUTDOWN###"
-                End If
+                    If RCD = "###SHUTDOWN###" Then
+                        trShutdown = New Thread(AddressOf shutdown)
+                        trShutdown.Start()
+                        returnedData = "###OKSHUTDOWN###"
+                    End If
 
-                If RCD = "###REBOOT###" Then
-                    trReboot = New Thread(AddressOf reboot)
-                    trReboot.Start()
-                    returnedData = "###OKREBOOT###"
-                End If
+                    If RCD = "###REBOOT###" Then
+                        trReboot = New Thread(AddressOf reboot)
+                        trReboot.Start()
+                        returnedData = "###OKREBOOT###"
+                    End If
 
-                If RCD = "###LOGOFF###" Then
-                    trLogOff = New Thread(AddressOf logoff)
-                    trLogOff.Start()
-                    returnedData = "###OKLOGOFF###"
-                End If
+                    If RCD = "###LOGOFF###" Then
+                        trLogOff = New Thread(AddressOf logoff)
+                        trLogOff.Start()
+                        returnedData = "###OKLOGOFF###"
+                    End If
 
-                If RCD = "###WARNING1###" Then
-                    trWarning = New Thread(AddressOf warningMessage)
-                    trWarning.Start()
-                    returnedData = "###OKWARNING1###"
-                End If
-                If RCD = "###WARNING2###" Then
-                    trWarning2 = New Thread(AddressOf warningMessage2)
-                    trWarning2.Start()
-                    returnedData = "###OKWARNING2###"
-                End If
+                    If RCD = "###WARNING1###" Then
+                        trWarning = New Thread(AddressOf warningMessage)
+                        trWarning.Start()
+                        returnedData = "###OKWARNING1###"
+                    End If
+                    If RCD = "###WARNING2###" Then
+                        trWarning2 = New Thread(AddressOf warningMessage2)
+                        trWarning2.Start()
+                        returnedData = "###OKWARNING2###"
+                    End If
 
-                If RCD = "###BLOCKSCREEN###" Then
-                    trBlockScreen = New Thread(AddressOf blockScreen)
-                    trBlockScreen.Start()
-                    returnedData = "###OKBLOCKSCREEN###"
-                End If
+                    If RCD = "###BLOCKSCREEN###" Then
+                        trBlockScreen = New Thread(AddressOf blockScreen)
+                        trBlockScreen.Start()
+                        returnedData = "###OKBLOCKSCREEN###"
+                    End If
 
-                If RCD = "###STARTPC###" Then
-                    trStartPC = New Thread(AddressOf startPC)
-                    trStartPC.Start()
-                    returnedData = "###OKSTARTPC###"
-                End If
-                If RCD = "###POPIN###" Then
-                    trPopIn = New Thread(AddressOf popIn)
-                    trPopIn.Start()
-                    returnedData = "###OKPOPIN###"
-                End If
+                    If RCD = "###STARTPC###" Then
+                        trStartPC = New Thread(AddressOf startPC)
+                        trStartPC.Start()
+                        returnedData = "###OKSTARTPC###"
+                    End If
+                    If RCD = "###POPIN###" Then
+                        trPopIn = New Thread(AddressOf popIn)
+                        trPopIn.Start()
+                        returnedData = "###OKPOPIN###"
+                    End If
 
-                If RCD = "###RAMPA###" Then
-                    trRampa = New Thread(AddressOf rampa)
-                    trRampa.Start()
-                    returnedData = "###OKRAMPA###"
-                End If
-                If RCD = "###BLOCKPROGRAM###" Then
-                    trBlockProg = New Thread(AddressOf blockProg)
-                    trBlockProg.Start()
-                    returnedData = "###OKBLOCKPROGRAM###"
-                End If
-                If RCD = "###UNBLOCKPROGRAM###" Then
-                    trUnblockProg = New Thread(AddressOf unblockProg)
-                    trUnblockProg.Start()
-                    returnedData = "###OKUNBLOCKPROGRAM###"
-                End If
-                If RCD = "###UPDATECLIENT###" Then
-                    trUpdate = New Thread(AddressOf updateProg)
-                    trUpdate.Start()
-                    returnedData = "###OKUPDATECLIENT###"
-                End If
+                    If RCD = "###RAMPA###" Then
+                        trRampa = New Thread(AddressOf rampa)
+                        trRampa.Start()
+                        returnedData = "###OKRAMPA###"
+                    End If
+                    If RCD = "###BLOCKPROGRAM###" Then
+                        trBlockProg = New Thread(AddressOf blockProg)
+                        trBlockProg.Start()
+                        returnedData = "###OKBLOCKPROGRAM###"
+                    End If
+                    If RCD = "###UNBLOCKPROGRAM###" Then
+                        trUnblockProg = New Thread(AddressOf unblockProg)
+                        trUnblockProg.Start()
+                        returnedData = "###OKUNBLOCKPROGRAM###"
+                    End If
+                    If RCD = "###UPDATECLIENT###" Then
+                        trUpdate = New Thread(AddressOf updateProg)
+                        trUpdate.Start()
+                        returnedData = "###OKUPDATECLIENT###"
+                    End If
 
-                Dim writer As New StreamWriter(networkStream)
-                writer.WriteLine(returnedData)
-                writer.Flush()
+                    Dim writer As New StreamWriter(networkStream)
+                    writer.WriteLine(returnedData)
+                    writer.Flush()
 
-                reader.Close()
-                writer.Close()
-                networkStream.Close()
-                client.Close()
+                    reader.Close()
+                    writer.Close()
+                    networkStream.Close()
+                    client.Close()
+                Catch ex As IOException
+                    ' A client that drops its connection ends only its own exchange; the next one is served.
+                    client.Close()
+                End Try
 
             End While
 
@@ -279,6 +286,8 @@ Public Class frmValmeVex
     End Sub
     Private Sub btnHide_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnHide.Click
         NotifyIcon1.Visible = True
+        ' Hidden as minimized, so that a click on the tray icon shows the form again.
+        Me.WindowState = FormWindowState.Minimized
         Me.Hide()
     End Sub
 
