@@ -46,22 +46,46 @@ Public Class UpdateTests
             End Sub)
     End Sub
 
-    <Fact>
-    Public Sub DownloadUnzipsWelreLorOverTheOldOneAndStartsIt()
-        Dim folder As String = Path.Combine(root, "app")
+    ''' <summary>Starts Update.exe from a copy of bin/ holding an old WelreLor.exe, clicks Update Now and answers each message box with OK.</summary>
+    Private Function Upgrade(ByVal folder As String, ByVal boxes As Integer) As Process
         Directory.CreateDirectory(folder)
         For Each f As String In Directory.GetFiles(bin, "*.dll").Concat({Path.Combine(bin, "Update.exe")})
             File.Copy(f, Path.Combine(folder, Path.GetFileName(f)))
         Next
         File.WriteAllText(Path.Combine(folder, "WelreLor.exe"), "old")
         Dim start As New ProcessStartInfo("mono", "Update.exe") With {.WorkingDirectory = folder, .UseShellExecute = False, .RedirectStandardOutput = True}
-        Dim upgrade As Process = Process.Start(start)
+        Dim upgrading As Process = Process.Start(start)
         Assert.True(Xdo.WaitFor(Function() Xdo.Windows().Contains("Availabe Version: 9.8.7.6")))
         Xdo.Click("Update Now")
-        Assert.True(Xdo.WaitFor(Function() Xdo.Windows().Contains("OK")))
-        Xdo.Click("OK")
-        Assert.True(upgrade.WaitForExit(10000))
+        For box As Integer = 1 To boxes
+            Assert.True(Xdo.WaitFor(Function() Xdo.Windows().Contains("OK")))
+            Xdo.Click("OK")
+            Threading.Thread.Sleep(1000)
+        Next
+        Assert.True(upgrading.WaitForExit(10000), "Update ends after its messages")
+        Return upgrading
+    End Function
+
+    <Fact>
+    Public Sub DownloadUnzipsWelreLorOverTheOldOneAndStartsIt()
+        Dim folder As String = Path.Combine(root, "app")
+        Dim upgrading As Process = Upgrade(folder, 1)
         Assert.Equal(File.ReadAllBytes(Path.Combine(bin, "UpdateClient.exe")), File.ReadAllBytes(Path.Combine(folder, "WelreLor.exe")))
-        Assert.Contains("UpdateClient (stand-in) was started", upgrade.StandardOutput.ReadToEnd())
+        Assert.Contains("UpdateClient (stand-in) was started", upgrading.StandardOutput.ReadToEnd())
+    End Sub
+
+    <Fact>
+    Public Sub AFailedDownloadInstallsNothingAndNoEntryIsWrittenOutsideTheFolder()
+        ' The server has no archive: the download fails and is reported, then the upgrade; nothing is unzipped.
+        ' The third box says that the old WelreLor.exe, which is no program here, cannot start.
+        File.Delete(Path.Combine(patch, "WelreLor.zip"))
+        Upgrade(Path.Combine(root, "missing"), 3)
+        Assert.Equal("old", File.ReadAllText(Path.Combine(root, "missing", "WelreLor.exe")))
+        ' An entry that leads out of the folder is refused, and the upgrade is reported as failed.
+        Using zip As ZipArchive = ZipFile.Open(Path.Combine(patch, "WelreLor.zip"), ZipArchiveMode.Create)
+            zip.CreateEntry("../escape.txt")
+        End Using
+        Upgrade(Path.Combine(root, "escape"), 3)
+        Assert.False(File.Exists(Path.Combine(root, "escape.txt")))
     End Sub
 End Class

@@ -35,8 +35,11 @@ Public Class frmUpdate
 
     Private Sub btnDownload_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDownload.Click
         dloadFile()
-        killProcess()
-        unzipFile()
+        ' A failed download leaves nothing to install: WelreLor keeps running and no archive is unzipped.
+        If booFail = False Then
+            killProcess()
+            unzipFile()
+        End If
         If booFail = False Then
             MsgBox("Successfully upgraded.", MsgBoxStyle.Information)
         Else
@@ -110,42 +113,48 @@ Public Class frmUpdate
     End Sub
 
     Private Sub unzip(ByVal filename As String, ByVal targetdir As String, ByVal overwrite As Boolean, Optional ByVal password As String = "")
-        Dim s As New ICSharpCode.SharpZipLib.Zip.ZipInputStream(File.OpenRead(filename))
-        Dim theEntry As ICSharpCode.SharpZipLib.Zip.ZipEntry = s.GetNextEntry()
-        Const BUFFER As Integer = 2048
-        While Not theEntry Is Nothing
-            If theEntry.Name.LastIndexOf("/") <> theEntry.Name.Length - 1 Then 'not directory
-                If theEntry.Name.IndexOf("/") > 0 Then 'expand sub dir
-
-                    If Not Directory.Exists(targetdir + "\" + theEntry.Name.Replace("/", "\").Substring(0, theEntry.Name.Replace("/", "\").LastIndexOf("\"))) Then
-                        Directory.CreateDirectory(targetdir + "\" + theEntry.Name.Replace("/", "\").Substring(0, theEntry.Name.Replace("/", "\").LastIndexOf("\")))
-                    End If
+        Using s As New ICSharpCode.SharpZipLib.Zip.ZipInputStream(File.OpenRead(filename))
+            Dim theEntry As ICSharpCode.SharpZipLib.Zip.ZipEntry = s.GetNextEntry()
+            Const BUFFER As Integer = 2048
+            While Not theEntry Is Nothing
+                ' An entry whose name leads out of the target folder is refused, and the upgrade fails.
+                If Not Path.GetFullPath(Path.Combine(targetdir, theEntry.Name)).StartsWith(Path.GetFullPath(targetdir) & Path.DirectorySeparatorChar) Then
+                    Throw New IOException("The archive entry " & theEntry.Name & " lies outside " & targetdir)
                 End If
+                If theEntry.Name.LastIndexOf("/") <> theEntry.Name.Length - 1 Then 'not directory
+                    If theEntry.Name.IndexOf("/") > 0 Then 'expand sub dir
 
-
-                Dim byteSz As Integer = -1
-                Dim bytesData(BUFFER) As Byte
-                Dim fs As New FileStream(Path.Combine(targetdir, theEntry.Name), FileMode.Create)
-
-                Do While True
-                    byteSz = s.Read(bytesData, 0, bytesData.Length)
-                    If byteSz > 0 Then
-                        fs.Write(bytesData, 0, byteSz)
-                    Else
-                        Exit Do
+                        If Not Directory.Exists(targetdir + "\" + theEntry.Name.Replace("/", "\").Substring(0, theEntry.Name.Replace("/", "\").LastIndexOf("\"))) Then
+                            Directory.CreateDirectory(targetdir + "\" + theEntry.Name.Replace("/", "\").Substring(0, theEntry.Name.Replace("/", "\").LastIndexOf("\")))
+                        End If
                     End If
-                Loop
 
-                fs.Flush()
-                fs.Close()
 
-                theEntry = s.GetNextEntry()
-            Else
-                'expand empty dir
-                Directory.CreateDirectory(targetdir + "\" + theEntry.Name.Replace("/", "\"))
-                theEntry = s.GetNextEntry()
-            End If
-        End While
+                    Dim byteSz As Integer = -1
+                    Dim bytesData(BUFFER) As Byte
+                    Using fs As New FileStream(Path.Combine(targetdir, theEntry.Name), FileMode.Create)
+
+                        Do While True
+                            byteSz = s.Read(bytesData, 0, bytesData.Length)
+                            If byteSz > 0 Then
+                                fs.Write(bytesData, 0, byteSz)
+                            Else
+                                Exit Do
+                            End If
+                        Loop
+
+                        fs.Flush()
+                        fs.Close()
+                    End Using
+
+                    theEntry = s.GetNextEntry()
+                Else
+                    'expand empty dir
+                    Directory.CreateDirectory(targetdir + "\" + theEntry.Name.Replace("/", "\"))
+                    theEntry = s.GetNextEntry()
+                End If
+            End While
+        End Using
 
     End Sub
 
