@@ -3,9 +3,9 @@ Imports Microsoft.Win32
 Public Class frmMain
     Private PAth As String = Application.StartupPath
     Private Sub frmMain_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        ' Closing is always cancelled, so the form cannot be shut by the user; only the End
-        ' statements in btnExit_Click and btnUpdate_Click stop the program.
-        e.Cancel = True
+        ' Closing is cancelled but for Windows shutting down, so the form cannot be shut by the user;
+        ' only the End statements in btnExit_Click and btnUpdate_Click stop the program.
+        If e.CloseReason <> CloseReason.WindowsShutDown Then e.Cancel = True
     End Sub
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         lblCurVersion.Text = My.Application.Info.Version.ToString
@@ -24,7 +24,12 @@ Public Class frmMain
             End While
 
         Catch ex As Exception
+            CloseDBConn()
+            ' Timer1 waits while the box is open, so a list that cannot be read shows one box at a time.
+            Dim blocking As Boolean = Timer1.Enabled
+            Timer1.Enabled = False
             MsgBox("Error to load list: " & Err.Description, MsgBoxStyle.Exclamation)
+            Timer1.Enabled = blocking
             Exit Sub
         End Try
         CloseDBConn()
@@ -53,8 +58,8 @@ Public Class frmMain
     Private Sub CreateAutoStart()
         Try
             Dim key As RegistryKey = Registry.LocalMachine.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run", True)
-            Dim Subkey As RegistryKey = key.CreateSubKey("Sytaza")
-            Subkey.SetValue("Blocker", PAth & "\Blocker.exe")
+            ' Windows runs the values of the Run key itself, not those of a subkey.
+            key.SetValue("Blocker", PAth & "\Blocker.exe")
         Catch ex As Exception
             MsgBox("Error Auto Start " & Err.Number & ":" & Err.Description)
             Exit Sub
@@ -63,8 +68,7 @@ Public Class frmMain
     Private Sub CreateAutoStart2()
         Try
             Dim key As RegistryKey = Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run", True)
-            Dim Subkey As RegistryKey = key.CreateSubKey("Sytaza")
-            Subkey.SetValue("Blocker", PAth & "\Blocker.exe")
+            key.SetValue("Blocker", PAth & "\Blocker.exe")
         Catch ex As Exception
             MsgBox("Error Auto Start " & Err.Number & ":" & Err.Description)
             Exit Sub
@@ -120,6 +124,9 @@ Public Class frmMain
                     Catch ex As System.ComponentModel.Win32Exception
                         ' Win32Exception means this instance could not be ended; the next instance
                         ' is tried.
+                        Continue For
+                    Catch ex As InvalidOperationException
+                        ' The instance ended before it was killed; the next instance is tried.
                         Continue For
                     End Try
                 Next

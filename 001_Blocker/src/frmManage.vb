@@ -34,6 +34,7 @@ Public Class frmManage
         Catch ex As Exception
 
             MsgBox("Error Loadlist: " & Err.Description)
+            CloseDBConn()
             Exit Sub
 
         End Try
@@ -55,6 +56,7 @@ Public Class frmManage
             End While
         Catch ex As Exception
             MsgBox("Error Loadlist: " & Err.Description)
+            CloseDBConn()
             Exit Sub
         End Try
         CloseDBConn()

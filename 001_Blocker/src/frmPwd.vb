@@ -25,9 +25,11 @@ Public Class frmPwd
                 MsgBox("Wrong password. Access denied!!!", MsgBoxStyle.Critical)
                 txtPwd.Text = ""
                 txtPwd.Focus()
+                CloseDBConn()
                 Exit Sub
             End If
         Catch ex As Exception
+            MsgBox("Error: " & Err.Description, MsgBoxStyle.Exclamation)
         End Try
         DBCommand.Dispose()
         CloseDBConn()
@@ -44,7 +46,7 @@ Public Class frmPwd
     End Sub
 
     Private Sub frmPwd_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        e.Cancel = True
+        If e.CloseReason <> CloseReason.WindowsShutDown Then e.Cancel = True
     End Sub
 
     Private Sub frmPwd_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
