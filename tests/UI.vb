@@ -44,6 +44,8 @@ Friend Module UI
             Sub()
                 Dim queue As New Queue(Of DialogResult)(answers)
                 Dim opened As New HashSet(Of Form)
+                ' Dialogs the program closed only hide; they are disposed at the end with the rest (timers included).
+                Dim dialogs As New List(Of Form)
                 Dim watch As New System.Windows.Forms.Timer With {.Interval = 100}
                 AddHandler watch.Tick,
                     Sub()
@@ -59,6 +61,7 @@ Friend Module UI
                             ElseIf f.Modal Then
                                 ' A window the program opens as a dialog is noted as [name]; OnDialog may work it, else it is closed.
                                 opened.Add(f)
+                                dialogs.Add(f)
                                 Dim hidden As EventHandler = Sub()
                                                                  opened.Remove(f)
                                                                  RemoveHandler f.VisibleChanged, hidden
@@ -77,7 +80,7 @@ Friend Module UI
                     failure = ex
                 End Try
                 watch.Dispose()
-                For Each f As Form In Application.OpenForms.Cast(Of Form).Where(Function(x) Not x.InvokeRequired).ToList()
+                For Each f As Form In Application.OpenForms.Cast(Of Form).Concat(dialogs).Where(Function(x) Not x.InvokeRequired).ToList()
                     f.Dispose()
                 Next
             End Sub)

@@ -61,6 +61,9 @@ Public Class WelreLorTests
                 Dim pc = App.Forms.frmPC1
                 pc.Show()
                 Click(pc.btnStart)
+                ' PC-02 starts in the same second; its session keeps a row of its own.
+                App.Forms.frmPC2.Show()
+                Click(App.Forms.frmPC2.btnStart)
                 Assert.Equal(Drawing.Color.Red, App.Forms.frmPCListMC.pic1.BackColor)
                 For second As Integer = 1 To 90
                     Fire(pc.tmEnd, "OnTick")
@@ -74,10 +77,15 @@ Public Class WelreLorTests
                 Fire(pc.txtPaid, "OnLostFocus")
                 Click(pc.btnStop)
                 Assert.Equal(Drawing.Color.LawnGreen, App.Forms.frmPCListMC.pic1.BackColor)
+                ' The next customer starts without a Close in between: the stopped session is saved first.
+                Click(pc.btnStart)
+                Click(pc.btnStop)
                 Click(pc.btnClose)
+                Click(App.Forms.frmPC2.btnClose)
                 Assert.Equal({"Rate has been saved.", "[frmPCListMC]", "Enter number only"}, Shown)
             End Sub)
-        Assert.Equal({"PC-01|1.5|" & FormatCurrency(3) & "|" & FormatCurrency(2) & "|0|jallera"}, Query(db, "SELECT PCNo, Duration, Charge, Paid, CPrint, UserName FROM TPCUse"))
+        Assert.Equal({"PC-01|1.5|" & FormatCurrency(3) & "|" & FormatCurrency(2) & "|0|jallera", "PC-02|0.0|0.0|0.0|0.0|jallera", "PC-01|0.0|0.0|0.0|0.0|jallera"},
+                     Query(db, "SELECT PCNo, Duration, Charge, Paid, CPrint, UserName FROM TPCUse ORDER BY rowid"))
     End Sub
 
     <Fact>
@@ -96,6 +104,9 @@ Public Class WelreLorTests
                                ElseIf dialog.Name = "frmTransfer" Then
                                    Dim t = App.Forms.frmTransfer
                                    Assert.False(t.radPC1.Enabled)
+                                   ' With no PC chosen, the session stays where it is.
+                                   Click(t.btnOK)
+                                   Assert.True(App.Forms.frmPC1.booActive)
                                    t.radPC6.Checked = True
                                    Click(t.btnOK)
                                End If
@@ -108,7 +119,7 @@ Public Class WelreLorTests
                 Assert.Equal("1", App.Forms.frmPC6.txtTraCharge.Text)
                 Assert.Equal(Drawing.Color.LawnGreen, App.Forms.frmPCListMC.pic1.BackColor)
                 Assert.Equal(Drawing.Color.Red, App.Forms.frmPCListMC.pic6.BackColor)
-                Assert.Equal({"[frmPC1]", "[frmTransfer]", "Sure to transfer computer?"}, Shown)
+                Assert.Equal({"[frmPC1]", "[frmTransfer]", "Select the PC to transfer to.", "Sure to transfer computer?"}, Shown)
             End Sub)
         Assert.Equal({"PC-01|", "PC-06|"}, Query(db, "SELECT PCNo, Duration FROM TPCUse ORDER BY PCNo"))
     End Sub
@@ -133,10 +144,10 @@ Public Class WelreLorTests
                 ip = App.Forms.frmIPMgmt
                 ip.Show()
                 Click(ip.btnNew)
+                Assert.False(ip.lv.Enabled, "the list takes no click while a new PC is entered")
                 ip.txtPCNo.Text = "PC-A"
                 ip.txtIPAdd.Text = "127.0.0.1"
                 Click(ip.btnSave)
-                Threading.Thread.Sleep(1100)
                 Click(ip.btnNew)
                 ip.txtPCNo.Text = "PC-B"
                 ip.txtIPAdd.Text = "127.0.0.2"
@@ -175,13 +186,21 @@ Public Class WelreLorTests
                     pc.dtpPrepaid.Value = Now.AddSeconds(2)
                     Pump(6000, Function() Not pc.booActive AndAlso Shown.Count = 5)
                     Assert.False(pc.booActive)
+                    ' A tick that comes late, after the stop's second, still stops the session.
+                    Click(pc.btnStart)
+                    pc.chkToStop.Checked = True
+                    pc.dtpPrepaid.Value = Now.AddSeconds(-1)
+                    Fire(pc.tmEnd, "OnTick")
+                    Assert.False(pc.booActive)
+                    Pump(3000, Function() Shown.Count = 6)
                     Dim list = App.Forms.frmPCListMulti
                     list.Show()
                     list.lv.Items(0).Selected = True
                     Fire(list.lv, "OnClick")
                     Click(list.btnUnlock)
-                    Pump(3000, Function() Shown.Count = 6)
-                    Assert.Equal({"PC-1 Screen Unlocked!", "PC-1 Screen Locked!", "PC-1 Warning Sent!", "PC-1 Program Blocker Running!", "PC-1 Screen Locked!", "Screen Unlocked!"}, Shown)
+                    Pump(3000, Function() Shown.Count = 7)
+                    Assert.Equal({"PC-1 Screen Unlocked!", "PC-1 Screen Locked!", "PC-1 Warning Sent!", "PC-1 Program Blocker Running!",
+                                  "PC-1 Screen Locked!", "PC-1 Screen Locked!", "Screen Unlocked!"}, Shown)
                 End Sub)
         Finally
             Xdo.StopValmeVex(agent)
@@ -216,6 +235,13 @@ Public Class WelreLorTests
                 Assert.Equal("Vacant", list.lv.Items(0).SubItems(2).Text)
                 Assert.Equal({"Information has been saved.", "Sure to stop PC-A?"}, Shown)
             End Sub, DialogResult.OK, DialogResult.Yes)
+        ' A session started before midnight and still running after it: its start time is later than now.
+        Query(db, "UPDATE TPC SET Status = 'Occupied', StartTime = '" & Format(Now.AddMinutes(1), "HH:mm") & "'")
+        Run(Sub()
+                Dim list = App.Forms.frmPCListMulti
+                list.Show()
+                Assert.Equal({"1439 min", FormatCurrency(1439)}, {list.lv.Items(0).SubItems(4).Text, list.lv.Items(0).SubItems(5).Text})
+            End Sub)
     End Sub
 
     <Fact>

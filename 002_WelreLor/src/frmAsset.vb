@@ -31,7 +31,7 @@ Public Class frmAsset
             Exit Sub
         End If
 
-        lblID.Text = System.DateTime.Now.ToString.GetHashCode.ToString("x")
+        lblID.Text = Guid.NewGuid.ToString("N")
         DBCommand = New OleDbCommand
         DBCommand.CommandText = "Insert Into TAsset(TID, AstItem, AstCat, AstDate, AstAmt, AstNote) Values (?, ?, ?, ?, ?, ?)"
         DBCommand.Parameters.AddWithValue("@TID", lblID.Text)

@@ -33,6 +33,8 @@ Public Class frmAssetCat
             ' The list box sorts the names itself.
             lst.Items.Add(DBRead.Item(1))
         Loop
+        DBRead.Close()
+        CloseDBConn()
     End Sub
 
     Private Sub btnDel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDel.Click
@@ -64,6 +66,7 @@ Public Class frmAssetCat
             DBCommand.ExecuteNonQuery()
         Catch ex As Exception
             MsgBox(Err.Number & Err.Description)
+            CloseDBConn()
             Exit Sub
         End Try
         CloseDBConn()

@@ -31,7 +31,7 @@ Public Class frmBill
         End If
 
         If MsgBox("Sure to update to reports?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
-            lblID.Text = System.DateTime.Now.ToString.GetHashCode.ToString("x")
+            lblID.Text = Guid.NewGuid.ToString("N")
             If Not cboBillItem.Items.Contains(cboBillItem.Text) Then InsertItem()
             InsertInfo()
             LoadList()

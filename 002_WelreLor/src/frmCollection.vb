@@ -44,13 +44,13 @@ Public Class frmCollection
             ' Second column of each TCollectionItem row.
             cboCollItem.Items.Add(DBRead(1))
         End While
-
+        DBRead.Close()
+        CloseDBConn()
     End Sub
 
     Private Sub createID()
-        ' Hashes the current time's default text form and writes it as hex; two saves with the
-        ' same time text get the same ID.
-        lblID.Text = System.DateTime.Now.ToString.GetHashCode.ToString("x")
+        ' A new GUID, so that records made in the same second still get IDs of their own.
+        lblID.Text = Guid.NewGuid.ToString("N")
     End Sub
 
     Private Sub InsertInfo()

@@ -22,6 +22,8 @@ Public Class frmCollectionItem
             ' Index 1 is the second column of SELECT *; the ListBox sorts entries itself.
             lst.Items.Add(DBRead(1))
         Loop
+        DBRead.Close()
+        CloseDBConn()
     End Sub
 
     Private Sub DeleteInfo()
@@ -37,6 +39,7 @@ Public Class frmCollectionItem
             DBCommand.ExecuteNonQuery()
         Catch ex As Exception
             MsgBox(Err.Number & Err.Description)
+            CloseDBConn()
             Exit Sub
         End Try
         CloseDBConn()

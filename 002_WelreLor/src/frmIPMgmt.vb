@@ -121,6 +121,7 @@ Public Class frmIPMgmt
         booNew = False
         If lv.SelectedItems.Count = 0 Then
             MsgBox("Select PC to edit.")
+            Exit Sub
         Else
             txtIPAdd.Enabled = True
             txtPCNo.Enabled = True
@@ -315,6 +316,9 @@ Public Class frmIPMgmt
         btnCancel.Enabled = True
         txtPCNo.Enabled = True
         txtIPAdd.Enabled = True
+        ' As in Edit, the list stays disabled until Save, so a click on a row cannot put its TID
+        ' into the new PC.
+        lv.Enabled = False
 
         txtPCNo.Text = ""
         txtIPAdd.Text = ""
@@ -324,10 +328,8 @@ Public Class frmIPMgmt
     End Sub
 
     Private Sub createID()
-        ' The Int32 hash of the current time text is written in lowercase hex. For example, -100
-        ' gives "ffffff9c". The default time text is only precise to the second, so two calls in
-        ' the same second give the same ID.
-        txtTID.Text = DateTime.Now.ToString.GetHashCode.ToString("x")
+        ' A new GUID, so that records made in the same second still get IDs of their own.
+        txtTID.Text = Guid.NewGuid.ToString("N")
     End Sub
 
     Private Sub btnDel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDel.Click

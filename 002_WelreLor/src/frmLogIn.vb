@@ -98,6 +98,7 @@ Public Class frmLogIn
             MsgBox("Access denied!!!", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly)
             txtPwd.Text = ""
             txtPwd.Focus()
+            CloseDBConn()
             Exit Sub
         End If
 
@@ -127,6 +128,8 @@ Public Class frmLogIn
         While DBRead.Read()
             cboUserName.Items.Add(DBRead.Item(1))
         End While
+        DBRead.Close()
+        CloseDBConn()
     End Sub
 
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click

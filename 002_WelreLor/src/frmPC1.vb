@@ -61,6 +61,8 @@ Public Class frmPC1
     End Sub
 
     Public Sub StartPC()
+        ' A session that was stopped but not closed is saved to its row before the next one starts.
+        If lblID.Text <> "" Then UpdateInfo()
         booActive = True
         mySec = 0
         txtDuration.Text = "0.0"
@@ -93,9 +95,8 @@ Public Class frmPC1
 
 
     Private Sub createID()
-        ' The ID comes from the hash of the current date-time text, so two starts within the same
-        ' second get the same ID.
-        lblID.Text = Date.Now.ToString().GetHashCode().ToString("x")
+        ' A new GUID, so that records made in the same second still get IDs of their own.
+        lblID.Text = Guid.NewGuid.ToString("N")
     End Sub
 
     Private Sub InsertInfo()
@@ -481,21 +482,10 @@ Public Class frmPC1
     End Sub
 
     Private Sub CheckAlarm()
-        'Actions
-        booWarn = False
-        booLock = True
-        booUnlock = False
-        booLogoff = False
-        booRestart = False
-        booShutdown = False
-        booBlock = False
-        booUnblock = False
-        booUpdate = False
-
         If chkToStop.CheckState = CheckState.Checked Then
-            ' Runs once per tmEnd tick. TimeOfDay is cut to whole seconds, so this matches only on
-            ' the tick that falls in the second shown by dtpPrepaid.
-            If CDate(dtpPrepaid.Text) = TimeOfDay Then
+            ' Reached once the picked time of day has come, also by a late tick that
+            ' skipped that very second.
+            If StopTimeReached(dtpPrepaid.Text) Then
                 Try
                     ' Same state changes as StopPC. Unchecking the box also disables dtpPrepaid
                     ' through CheckedChanged, so the stop fires only once.
@@ -507,6 +497,17 @@ Public Class frmPC1
                     frmPCListMC.pic1.BackColor = Color.LawnGreen
                     frmPCListMC.lblP1.Text = "0.00"
                     chkToStop.CheckState = CheckState.Unchecked
+                    ' Lock is set only now, so no tick undoes the command a button has
+                    ' just set for SendMessage.
+                    booWarn = False
+                    booLock = True
+                    booUnlock = False
+                    booLogoff = False
+                    booRestart = False
+                    booShutdown = False
+                    booBlock = False
+                    booUnblock = False
+                    booUpdate = False
                     trSendMessage = New Threading.Thread(AddressOf SendMessage)
                     trSendMessage.Start()
                 Catch ex As Exception

@@ -52,6 +52,8 @@ Public Class frmPC10
     End Sub
 
     Public Sub StartPC()
+        ' A session that was stopped but not closed is saved to its row before the next one starts.
+        If lblID.Text <> "" Then UpdateInfo()
         booActive = True
         mySec = 0
         txtDuration.Text = "0.0"
@@ -79,8 +81,8 @@ Public Class frmPC10
     End Sub
 
     Private Sub createID()
-        ' The ID comes only from the current date-time text, which changes once a second.
-        lblID.Text = DateTime.Now.ToString.GetHashCode.ToString("x")
+        ' A new GUID, so that records made in the same second still get IDs of their own.
+        lblID.Text = Guid.NewGuid.ToString("N")
     End Sub
 
 
@@ -145,8 +147,8 @@ Public Class frmPC10
     End Sub
 
     ''' <summary>
-    ''' Stopping does not save anything. The fields keep their last values until Close writes them
-    ''' through UpdateInfo.
+    ''' Stopping does not save anything. The fields keep their last values until Close, or the next
+    ''' start, writes them through UpdateInfo.
     ''' </summary>
     Public Sub StopPC()
         booActive = False
@@ -160,8 +162,8 @@ Public Class frmPC10
 
     Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
         If lblID.Text <> "" Then
-            ' This is the only place the session row is updated with the duration, charges, note
-            ' and end time.
+            ' Here, and at the next start, the session row is updated with the duration, charges,
+            ' note and end time.
             UpdateInfo()
         End If
         Me.Close()
@@ -447,23 +449,10 @@ Public Class frmPC10
     End Sub
 
     Private Sub CheckAlarm()
-        ' Lock is the command sent when the scheduled time is reached. The flags are set on every
-        ' tick but are only used when the time matches.
-        booWarn = False
-        booUnlock = False
-        booLock = True
-        booLogoff = False
-        booRestart = False
-        booShutdown = False
-        booBlock = False
-        booUnblock = False
-        booUpdate = False
-
         If chkToStop.CheckState = Windows.Forms.CheckState.Checked Then
-            ' The picker text is compared as a time of day, so this matches only in the exact
-            ' second it shows. It is checked once per tmEnd tick, and only while the box is
-            ' checked.
-            If dtpPrepaid.Text = TimeOfDay Then
+            ' Reached once the picked time of day has come, also by a late tick that
+            ' skipped that very second.
+            If StopTimeReached(dtpPrepaid.Text) Then
                 Try
                     ' These steps match StopPC, followed by unchecking the box and sending the
                     ' lock command.
@@ -477,6 +466,17 @@ Public Class frmPC10
                     ' Unchecking stops further checks and disables the picker, so the lock command
                     ' is sent only once per schedule.
                     chkToStop.CheckState = System.Windows.Forms.CheckState.Unchecked
+                    ' Lock is set only now, so no tick undoes the command a button has
+                    ' just set for SendMessage.
+                    booWarn = False
+                    booUnlock = False
+                    booLock = True
+                    booLogoff = False
+                    booRestart = False
+                    booShutdown = False
+                    booBlock = False
+                    booUnblock = False
+                    booUpdate = False
                     trSendMessage = New System.Threading.Thread(AddressOf SendMessage)
                     trSendMessage.Start()
                 Catch ex As Exception

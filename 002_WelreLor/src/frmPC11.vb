@@ -42,6 +42,8 @@ Public Class frmPC11
     End Sub
 
     Public Sub StartPC()
+        ' A session that was stopped but not closed is saved to its row before the next one starts.
+        If lblID.Text <> "" Then UpdateInfo()
         booActive = True
         mySec = 0
         txtDuration.Text = "0.0"
@@ -69,9 +71,8 @@ Public Class frmPC11
         Call InsertInfo()
     End Sub
     Private Sub createID()
-        ' The hex hash of the current date-time text becomes the session key. UpdateInfo finds the
-        ' row by it, so lblID must not change until Close.
-        lblID.Text = DateTime.Now.ToString.GetHashCode.ToString("x")
+        ' A new GUID, so that records made in the same second still get IDs of their own.
+        lblID.Text = Guid.NewGuid.ToString("N")
     End Sub
     Private Sub InsertInfo()
         Try
@@ -130,8 +131,8 @@ Public Class frmPC11
         Call StopPC()
     End Sub
     ''' <summary>
-    ''' Stopping only ends timing and frees the PC on the list. The figures reach the database only
-    ''' through UpdateInfo on Close.
+    ''' Stopping only ends timing and frees the PC on the list. The figures reach the database
+    ''' through UpdateInfo on Close, or at the next start.
     ''' </summary>
     Public Sub StopPC()
         booActive = False
@@ -406,22 +407,13 @@ Public Class frmPC11
         End If
     End Sub
     ''' <summary>
-    ''' Called on every tmEnd tick while the box is ticked. The lock flag is set here so the alarm
-    ''' sends the lock command.
+    ''' Called on every tmEnd tick while the box is ticked. The lock flag is set when the alarm
+    ''' fires, so it sends the lock command.
     ''' </summary>
     Private Sub CheckAlarm()
-        booWarn = False
-        booUnlock = False
-        booLock = True
-        booLogoff = False
-        booRestart = False
-        booShutdown = False
-        booBlock = False
-        booUnblock = False
-        booUpdate = False
-        ' TimeOfDay and the time-only picker text share the same default date, so only the times
-        ' are compared, to the second. A tick must fall within the chosen second for a match.
-        If chkToStop.CheckState = 1 AndAlso CDate(dtpPrepaid.Text) = TimeOfDay() Then
+        ' Reached once the picked time of day has come, also by a late tick that
+        ' skipped that very second.
+        If chkToStop.CheckState = 1 AndAlso StopTimeReached(dtpPrepaid.Text) Then
             Try
                 ' Repeats StopPC's steps. Unchecking the box stops further CheckAlarm calls, so
                 ' the alarm fires once.
@@ -433,6 +425,17 @@ Public Class frmPC11
                 frmPCListMC.pic11.BackColor = Color.LawnGreen
                 frmPCListMC.lblP11.Text = "0.00"
                 chkToStop.CheckState = CheckState.Unchecked
+                ' Lock is set only now, so no tick undoes the command a button has
+                ' just set for SendMessage.
+                booWarn = False
+                booUnlock = False
+                booLock = True
+                booLogoff = False
+                booRestart = False
+                booShutdown = False
+                booBlock = False
+                booUnblock = False
+                booUpdate = False
                 trSendMessage = New Thread(AddressOf SendMessage)
                 trSendMessage.Start()
             Catch ex As Exception

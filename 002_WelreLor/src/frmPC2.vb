@@ -45,6 +45,8 @@ Public Class frmPC2
     End Sub
 
     Sub StartPC()
+        ' A session that was stopped but not closed is saved to its row before the next one starts.
+        If lblID.Text <> "" Then UpdateInfo()
         booActive = True
 
         mySec = 0
@@ -76,9 +78,8 @@ Public Class frmPC2
     End Sub
 
     Private Sub createID()
-        ' This is the hash of the current date-time text, in hex. Two starts within the same
-        ' second give the same text and so the same TID.
-        lblID.Text = Date.Now.ToString.GetHashCode.ToString("x")
+        ' A new GUID, so that records made in the same second still get IDs of their own.
+        lblID.Text = Guid.NewGuid.ToString("N")
     End Sub
 
     Private Sub InsertInfo()
@@ -450,22 +451,10 @@ Public Class frmPC2
     End Sub
 
     Private Sub CheckAlarm()
-        ' The scheduled stop sends only the lock command. These flags are set on every tick,
-        ' before the time test.
-        booWarn = False
-        booUnlock = False
-        booLock = True
-        booLogoff = False
-        booRestart = False
-        booShutdown = False
-        booBlock = False
-        booUnblock = False
-        booUpdate = False
-
         If chkToStop.CheckState = CheckState.Checked Then
-            ' Both sides are time-only values on the same base date, so this matches only on a
-            ' tick that falls within the chosen second. CheckAlarm runs once per tick.
-            If CDate(dtpPrepaid.Text) = TimeOfDay Then
+            ' Reached once the picked time of day has come, also by a late tick that
+            ' skipped that very second.
+            If StopTimeReached(dtpPrepaid.Text) Then
                 Try
                     ' These are the same steps as StopPC, plus unchecking so the alarm cannot fire
                     ' again. Nothing is written to the database here.
@@ -478,6 +467,17 @@ Public Class frmPC2
                     frmPCListMC.lblP2.Text = "0.00"
                     chkToStop.CheckState = CheckState.Unchecked
 
+                    ' Lock is set only now, so no tick undoes the command a button has
+                    ' just set for SendMessage.
+                    booWarn = False
+                    booUnlock = False
+                    booLock = True
+                    booLogoff = False
+                    booRestart = False
+                    booShutdown = False
+                    booBlock = False
+                    booUnblock = False
+                    booUpdate = False
                     trSendMessage = New System.Threading.Thread(AddressOf SendMessage)
                     trSendMessage.Start()
                 Catch ex As Exception

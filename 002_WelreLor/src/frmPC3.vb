@@ -60,6 +60,8 @@ Public Class frmPC3
     ''' createID must run before InsertInfo, because InsertInfo stores lblID.Text as the row key.
     ''' </summary>
     Public Sub StartPC()
+        ' A session that was stopped but not closed is saved to its row before the next one starts.
+        If lblID.Text <> "" Then UpdateInfo()
         booActive = True
         mySec = 0
         txtDuration.Text = "0.0"
@@ -85,9 +87,8 @@ Public Class frmPC3
     End Sub
 
     Private Sub createID()
-        ' The ID is the hash of the current date-time text, in hex. Two starts within the same
-        ' second give the same text and so the same TID.
-        lblID.Text = DateTime.Now.ToString.GetHashCode.ToString("x")
+        ' A new GUID, so that records made in the same second still get IDs of their own.
+        lblID.Text = Guid.NewGuid.ToString("N")
     End Sub
 
     Private Sub InsertInfo()
@@ -469,24 +470,14 @@ Public Class frmPC3
     End Sub
 
     ''' <summary>
-    ''' The lock flag is set before the time test, so the stop sends BLOCKSCREEN to the station.
+    ''' The lock flag is set once the time is reached, so the stop sends BLOCKSCREEN to the station.
     ''' This repeats StopPC inline and does not write the record.
     ''' </summary>
     Private Sub CheckAlarm()
-        booWarn = False
-        booUnlock = False
-        booLock = True
-        booLogoff = False
-        booRestart = False
-        booShutdown = False
-        booBlock = False
-        booUnblock = False
-        booUpdate = False
         If chkToStop.CheckState = CheckState.Checked Then
-            ' TimeOfDay and a time-only CDate both carry the same default date, so only the time
-            ' is compared. The match is exact to the second, so it relies on a tick landing inside
-            ' that second.
-            If CDate(dtpPrepaid.Text) = TimeOfDay Then
+            ' Reached once the picked time of day has come, also by a late tick that
+            ' skipped that very second.
+            If StopTimeReached(dtpPrepaid.Text) Then
                 Try
                     booActive = False
                     tmStart.Enabled = True
@@ -497,6 +488,17 @@ Public Class frmPC3
                     frmPCListMC.lblP3.Text = "0.00"
                     ' Unchecking stops the alarm from firing again on later ticks.
                     chkToStop.CheckState = CheckState.Unchecked
+                    ' Lock is set only now, so no tick undoes the command a button has
+                    ' just set for SendMessage.
+                    booWarn = False
+                    booUnlock = False
+                    booLock = True
+                    booLogoff = False
+                    booRestart = False
+                    booShutdown = False
+                    booBlock = False
+                    booUnblock = False
+                    booUpdate = False
                     trSendMessage = New Thread(AddressOf SendMessage)
                     trSendMessage.Start()
                 Catch ex As Exception

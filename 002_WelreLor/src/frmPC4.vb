@@ -67,6 +67,8 @@ Public Class frmPC4
     ''' lblStart, which becomes the start time written to TStart.
     ''' </summary>
     Public Sub StartPC()
+        ' A session that was stopped but not closed is saved to its row before the next one starts.
+        If lblID.Text <> "" Then UpdateInfo()
         booActive = True
         mySec = 0
         txtDuration.Text = "0.0"
@@ -95,9 +97,8 @@ Public Class frmPC4
     End Sub
 
     Private Sub createID()
-        ' The ID is the hash of the current time text, in hex. Two starts within the same second
-        ' produce the same text and so the same ID.
-        lblID.Text = DateTime.Now.ToString.GetHashCode.ToString("x")
+        ' A new GUID, so that records made in the same second still get IDs of their own.
+        lblID.Text = Guid.NewGuid.ToString("N")
     End Sub
 
     ''' <summary>
@@ -510,24 +511,14 @@ Public Class frmPC4
     End Sub
 
     ''' <summary>
-    ''' Always primes the lock command. The session ends only when the picker time equals the
-    ''' current time to the second, so a tick has to land in that second.
+    ''' Primes the lock command when the session ends, once the picker time is reached, also by a
+    ''' tick that skipped that second.
     ''' </summary>
     Private Sub CheckAlarm()
-
-        booWarn = False
-        booUnlock = False
-        booLock = True
-        booLogoff = False
-        booRestart = False
-        booShutdown = False
-        booBlock = False
-        booUnblock = False
-        booUpdate = False
-
         If chkToStop.CheckState = CheckState.Checked Then
-            ' Both sides carry only a time of day, so this compares times without dates.
-            If CType(dtpPrepaid.Text, Date) = TimeOfDay Then
+            ' Reached once the picked time of day has come, also by a late tick that
+            ' skipped that very second.
+            If StopTimeReached(dtpPrepaid.Text) Then
 
                 Try
                     ' Repeats StopPC's steps. It also unchecks the box so the lock is sent once.
@@ -541,6 +532,17 @@ Public Class frmPC4
                     frmPCListMC.lblP4.Text = "0.00"
                     chkToStop.CheckState = CheckState.Unchecked
 
+                    ' Lock is set only now, so no tick undoes the command a button has
+                    ' just set for SendMessage.
+                    booWarn = False
+                    booUnlock = False
+                    booLock = True
+                    booLogoff = False
+                    booRestart = False
+                    booShutdown = False
+                    booBlock = False
+                    booUnblock = False
+                    booUpdate = False
                     trSendMessage = New Thread(AddressOf Me.SendMessage)
                     trSendMessage.Start()
 

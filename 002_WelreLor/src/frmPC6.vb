@@ -64,6 +64,8 @@ Public Class frmPC6
     ''' session. createID must run before InsertInfo because the new row is keyed by lblID.
     ''' </summary>
     Sub StartPC()
+        ' A session that was stopped but not closed is saved to its row before the next one starts.
+        If lblID.Text <> "" Then UpdateInfo()
         booActive = True
 
         mySec = 0
@@ -99,10 +101,8 @@ Public Class frmPC6
 
     End Sub
     Private Sub createID()
-        ' The ID is the hash of the current time text, which has one-second resolution. Sessions
-        ' started in the same second get the same TID, and UpdateInfo's Where TID = ? would then
-        ' match them all.
-        lblID.Text = DateTime.Now.ToString.GetHashCode.ToString("x")
+        ' A new GUID, so that records made in the same second still get IDs of their own.
+        lblID.Text = Guid.NewGuid.ToString("N")
     End Sub
 
     ''' <summary>
@@ -191,7 +191,7 @@ Public Class frmPC6
 
     Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
         ' Only a session started in this form has an ID. Stop does not save, so the final figures
-        ' reach TPCUse only when the form is closed here.
+        ' reach TPCUse when the form is closed here, or when the next session starts.
         If lblID.Text <> "" Then
             Call UpdateInfo()
         End If
@@ -564,24 +564,14 @@ Public Class frmPC6
     End Sub
 
     ''' <summary>
-    ''' The flags are set to lock on every call, before the time test, so the SendMessage started
-    ''' below sends only the lock command.
+    ''' The flags are set to lock once the time is reached, so the SendMessage started below sends
+    ''' only the lock command.
     ''' </summary>
     Private Sub CheckAlarm()
-
-        booWarn = False
-        booUnlock = False
-        booLock = True
-        booLogoff = False
-        booRestart = False
-        booShutdown = False
-        booBlock = False
-        booUnblock = False
-        booUpdate = False
         If chkToStop.CheckState = CheckState.Checked Then
-            ' This fires only on a tick whose clock time equals the picker time to the second.
-            ' Ticks are about one second apart.
-            If CDate(dtpPrepaid.Text) = CDate(TimeOfDay) Then
+            ' Reached once the picked time of day has come, also by a late tick that
+            ' skipped that very second.
+            If StopTimeReached(dtpPrepaid.Text) Then
                 Try
                     booActive = False
 
@@ -600,6 +590,17 @@ Public Class frmPC6
                     ' Unchecking ends the per-tick alarm check, so the lock is sent only once.
                     chkToStop.CheckState = CheckState.Unchecked
 
+                    ' Lock is set only now, so no tick undoes the command a button has
+                    ' just set for SendMessage.
+                    booWarn = False
+                    booUnlock = False
+                    booLock = True
+                    booLogoff = False
+                    booRestart = False
+                    booShutdown = False
+                    booBlock = False
+                    booUnblock = False
+                    booUpdate = False
                     trSendMessage = New Thread(AddressOf SendMessage)
                     trSendMessage.Start()
 

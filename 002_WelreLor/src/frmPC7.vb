@@ -58,6 +58,8 @@ Public Class frmPC7
     End Sub
 
     Public Sub StartPC()
+        ' A session that was stopped but not closed is saved to its row before the next one starts.
+        If lblID.Text <> "" Then UpdateInfo()
         booActive = True
         ' Counts seconds since Start; tmEnd adds one per tick.
         mySec = 0
@@ -88,9 +90,8 @@ Public Class frmPC7
     End Sub
 
     Private Sub createID()
-        ' The hex hash of the current date and time becomes the TID that ties InsertInfo's row to
-        ' UpdateInfo's later update.
-        lblID.Text = Date.Now.ToString.GetHashCode.ToString("x")
+        ' A new GUID, so that records made in the same second still get IDs of their own.
+        lblID.Text = Guid.NewGuid.ToString("N")
     End Sub
 
     Private Sub InsertInfo()
@@ -160,7 +161,7 @@ Public Class frmPC7
 
     ''' <summary>
     ''' Stopping writes nothing to the database. The final figures stay on screen, and the row is
-    ''' updated only when the form is closed.
+    ''' updated when the form is closed or the next session starts.
     ''' </summary>
     Public Sub StopPC()
         booActive = False
@@ -490,22 +491,10 @@ Public Class frmPC7
     End Sub
 
     Private Sub CheckAlarm()
-        booWarn = False
-        booUnlock = False
-        ' Lock is the only flag set, so the scheduled stop sends the lock-screen command to the
-        ' client.
-        booLock = True
-        booLogoff = False
-        booRestart = False
-        booShutdown = False
-        booBlock = False
-        booUnblock = False
-        booUpdate = False
-
         If chkToStop.CheckState = CheckState.Checked Then
-            ' The stop fires only on a tick whose time of day equals the picker value to the
-            ' second, because tmEnd ticks once a second.
-            If CDate(dtpPrepaid.Text) = TimeOfDay Then
+            ' Reached once the picked time of day has come, also by a late tick that
+            ' skipped that very second.
+            If StopTimeReached(dtpPrepaid.Text) Then
                 Try
                     booActive = False
                     tmStart.Enabled = True
@@ -520,6 +509,17 @@ Public Class frmPC7
                     ' sent once.
                     chkToStop.CheckState = CheckState.Unchecked
 
+                    ' Lock is set only now, so no tick undoes the command a button has
+                    ' just set for SendMessage.
+                    booWarn = False
+                    booUnlock = False
+                    booLock = True
+                    booLogoff = False
+                    booRestart = False
+                    booShutdown = False
+                    booBlock = False
+                    booUnblock = False
+                    booUpdate = False
                     trSendMessage = New System.Threading.Thread(AddressOf SendMessage)
                     trSendMessage.Start()
                 Catch ex As Exception

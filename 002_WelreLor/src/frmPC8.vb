@@ -50,6 +50,8 @@ Public Class frmPC8
         StartPC()
     End Sub
     Public Sub StartPC()
+        ' A session that was stopped but not closed is saved to its row before the next one starts.
+        If lblID.Text <> "" Then UpdateInfo()
         booActive = True
         mySec = 0
         txtDuration.Text = "0.0"
@@ -77,9 +79,8 @@ Public Class frmPC8
 
     End Sub
     Private Sub createID()
-        ' Date.Now.ToString changes only once per second. Sessions started in the same second get
-        ' the same TID, and UpdateInfo would then change every row that has it.
-        lblID.Text = CStr(Date.Now.ToString.GetHashCode.ToString("x"))
+        ' A new GUID, so that records made in the same second still get IDs of their own.
+        lblID.Text = Guid.NewGuid.ToString("N")
     End Sub
     Private Sub InsertInfo()
         Try
@@ -145,7 +146,7 @@ Public Class frmPC8
     End Sub
     ''' <summary>
     ''' Stopping only freezes the clock and shows the PC as free on the list form. The totals reach
-    ''' TPCUse only through UpdateInfo, when the form is closed.
+    ''' TPCUse through UpdateInfo, when the form is closed or the next session starts.
     ''' </summary>
     Public Sub StopPC()
         booActive = False
@@ -473,24 +474,10 @@ Public Class frmPC8
     End Sub
 
     Private Sub CheckAlarm()
-        ' Only booLock is set, so reaching the picked time locks the client screen. SendMessage
-        ' sends every command whose flag is true, which is why every caller clears all the other
-        ' flags.
-        booWarn = False
-        booUnlock = False
-        booLock = True
-        booLogoff = False
-        booRestart = False
-        booShutdown = False
-        booBlock = False
-        booUnblock = False
-        booUpdate = False
-
         If chkToStop.CheckState = CheckState.Checked Then
-            ' The picker text is converted to a time and compared for equality. The stop therefore
-            ' fires only on a tick whose current time matches the picker exactly. Unchecking the
-            ' box below keeps it from firing a second time.
-            If dtpPrepaid.Text = TimeOfDay Then
+            ' Reached once the picked time of day has come, also by a late tick that
+            ' skipped that very second.
+            If StopTimeReached(dtpPrepaid.Text) Then
                 Try
                     ' These are the same steps as StopPC plus unchecking the box. Like StopPC,
                     ' they write nothing to TPCUse.
@@ -502,6 +489,17 @@ Public Class frmPC8
                     frmPCListMC.pic8.BackColor = LawnGreen
                     frmPCListMC.lblP8.Text = "0.00"
                     chkToStop.CheckState = CheckState.Unchecked
+                    ' Lock is set only now, so no tick undoes the command a button has
+                    ' just set for SendMessage.
+                    booWarn = False
+                    booUnlock = False
+                    booLock = True
+                    booLogoff = False
+                    booRestart = False
+                    booShutdown = False
+                    booBlock = False
+                    booUnblock = False
+                    booUpdate = False
                     trSendMessage = New System.Threading.Thread(AddressOf SendMessage)
                     trSendMessage.Start()
                 Catch

@@ -80,6 +80,8 @@ Public Class frmPC9
     ''' UpdateInfo uses later.
     ''' </summary>
     Public Sub StartPC()
+        ' A session that was stopped but not closed is saved to its row before the next one starts.
+        If lblID.Text <> "" Then UpdateInfo()
         booActive = True
 
         mySec = 0
@@ -109,9 +111,8 @@ Public Class frmPC9
     End Sub
 
     Private Sub createID()
-        ' The ID depends only on the current date-time text. Two calls within the same second
-        ' produce the same text and therefore the same ID.
-        lblID.Text = DateTime.Now.ToString.GetHashCode.ToString("x")
+        ' A new GUID, so that records made in the same second still get IDs of their own.
+        lblID.Text = Guid.NewGuid.ToString("N")
     End Sub
 
     Private Sub InsertInfo()
@@ -186,8 +187,8 @@ Public Class frmPC9
     End Sub
 
     Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
-        ' UpdateInfo is the only place the finished session's charges, note and end time are
-        ' saved.
+        ' UpdateInfo, here or at the next start, saves the finished session's charges, note and
+        ' end time.
         If lblID.Text <> "" Then
             Call UpdateInfo()
         End If
@@ -503,25 +504,14 @@ Public Class frmPC9
     End Sub
 
     ''' <summary>
-    ''' The lock flag is set first so that, when the picked time is reached, SendMessage sends the
+    ''' The lock flag is set when the picked time is reached, so that SendMessage sends the
     ''' lock command.
     ''' </summary>
     Private Sub CheckAlarm()
-        booWarn = False
-        booUnlock = False
-        booLock = True
-        booLogoff = False
-        booRestart = False
-        booShutdown = False
-        booBlock = False
-        booUnblock = False
-        booUpdate = False
-
         If chkToStop.CheckState = CheckState.Checked Then
-            ' TimeOfDay has whole-second precision, and the picker shows a time only. This matches
-            ' only during the exact second picked, which is why it is tested on every one-second
-            ' tick.
-            If CDate(dtpPrepaid.Text) = TimeOfDay Then
+            ' Reached once the picked time of day has come, also by a late tick that
+            ' skipped that very second.
+            If StopTimeReached(dtpPrepaid.Text) Then
                 Try
                     ' These steps repeat StopPC's state changes.
                     booActive = False
@@ -536,6 +526,17 @@ Public Class frmPC9
                     ' Unchecking keeps later ticks from calling CheckAlarm again.
                     chkToStop.CheckState = CheckState.Unchecked
 
+                    ' Lock is set only now, so no tick undoes the command a button has
+                    ' just set for SendMessage.
+                    booWarn = False
+                    booUnlock = False
+                    booLock = True
+                    booLogoff = False
+                    booRestart = False
+                    booShutdown = False
+                    booBlock = False
+                    booUnblock = False
+                    booUpdate = False
                     trSendMessage = New System.Threading.Thread(AddressOf SendMessage)
                     trSendMessage.Start()
                 Catch ex As Exception

@@ -155,6 +155,8 @@ Public Class frmPCListMulti
                 LoadDuration()
                 txtPaid.Enabled = False
                 txtNote.Enabled = False
+                ' LoadDuration has rebuilt the list, so the rest of the selection is gone.
+                Exit For
             ElseIf strStatus = "Vacant" Then
                 intMsg = MsgBox("Sure to Start PC?", MsgBoxStyle.OkCancel)
                 If intMsg <> 1 Then
@@ -167,6 +169,7 @@ Public Class frmPCListMulti
                 txtPaid.Enabled = True
                 txtNote.Enabled = True
                 chkToStop.Enabled = True
+                Exit For
             Else
                 MsgBox(strStatus)
             End If
@@ -437,8 +440,9 @@ Public Class frmPCListMulti
                     osItem = New ListViewItem.ListViewSubItem
                     ' Both times are "HH:mm" strings without seconds, so the minute count steps
                     ' only when the clock minute changes. A start of 09:15 and a now of 10:45
-                    ' gives "90 min".
-                    osItem.Text = FormatNumber(DateDiff(DateInterval.Minute, dr("StartTime") & "", strNow), 0) & " min"
+                    ' gives "90 min"; a start of 23:30 and a now of 00:10, past midnight, "40 min".
+                    ' No digit grouping, so Val below reads "1500 min" whole.
+                    osItem.Text = FormatNumber((DateDiff(DateInterval.Minute, dr("StartTime") & "", strNow) + 1440) Mod 1440, 0, , , TriState.False) & " min"
 
                     strTotalMins = osItem.Text
                     oItem.ForeColor = Color.Red
@@ -744,7 +748,8 @@ Public Class frmPCListMulti
 
     Private Sub btnTransfer_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnTransfer.Click
 
-        If Trim(lblIPNo.Text) = "" Then
+        ' The six-second refresh rebuilds the list and drops its selection, which the lines below read.
+        If Trim(lblIPNo.Text) = "" Or lv.SelectedItems.Count = 0 Then
             MsgBox("Select the PC No to execute.")
             Exit Sub
         End If
@@ -760,7 +765,7 @@ Public Class frmPCListMulti
         strPaid = lv.SelectedItems.Item(0).SubItems(6).Text
         strNote = lv.SelectedItems.Item(0).SubItems(7).Text
 
-        frmTransfer.lblPC.Text = Me.Text
+        frmTransfer.lblPC.Text = strPC
         frmTransfer.lblDuration.Text = strDuration
         frmTransfer.lblCharge.Text = strCharges
         frmTransfer.lblPaid.Text = txtPaid.Text

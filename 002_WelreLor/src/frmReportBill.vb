@@ -33,8 +33,8 @@ Public Class frmReportBill
                 oItem.SubItems.Add(osItem)
 
                 osItem = New ListViewItem.ListViewSubItem
-                ' Appending "" turns a null amount into an empty string before it is formatted.
-                osItem.Text = FormatCurrency(dbRow("BillAmt") & "")
+                ' A null amount shows as 0.
+                osItem.Text = FormatCurrency(Amount(dbRow("BillAmt")))
                 oItem.SubItems.Add(osItem)
 
                 osItem = New ListViewItem.ListViewSubItem
@@ -82,7 +82,7 @@ Public Class frmReportBill
                 oItem.SubItems.Add(osItem)
 
                 osItem = New ListViewItem.ListViewSubItem
-                osItem.Text = FormatCurrency(dbRow("BillAmt") & "")
+                osItem.Text = FormatCurrency(Amount(dbRow("BillAmt")))
                 oItem.SubItems.Add(osItem)
 
                 osItem = New ListViewItem.ListViewSubItem
@@ -125,7 +125,7 @@ Public Class frmReportBill
                 oItem.SubItems.Add(osItem)
 
                 osItem = New ListViewItem.ListViewSubItem
-                osItem.Text = FormatCurrency(dbRow("BillAmt") & "")
+                osItem.Text = FormatCurrency(Amount(dbRow("BillAmt")))
                 oItem.SubItems.Add(osItem)
 
                 osItem = New ListViewItem.ListViewSubItem
@@ -159,6 +159,7 @@ Public Class frmReportBill
         DBAdapter.SelectCommand = New OleDbCommand("Select * from TBill where DateValue(BillDate) = ?", DBConn)
         DBAdapter.SelectCommand.Parameters.AddWithValue("@BillDate", dtpTo.Value.Date)
         DBAdapter.Fill(DBSet)
+        CloseDBConn()
         If DBSet.Tables(0).Rows.Count > 0 Then
             ' This is reached only when the date has at least one bill, so the sum has rows to
             ' add.
@@ -289,6 +290,7 @@ Public Class frmReportBill
             ' order.
             cboItem.Items.Add(DBRead.Item(1))
         End While
-
+        DBRead.Close()
+        CloseDBConn()
     End Sub
 End Class

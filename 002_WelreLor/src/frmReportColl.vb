@@ -42,10 +42,8 @@ Public Class frmReportColl
                     osItem.Text = dr.Item("ColDay") & ""
                     oItem.SubItems.Add(osItem)
                     osItem = New ListViewItem.ListViewSubItem
-                    ' A DBNull amount becomes "" here, and FormatCurrency cannot convert empty
-                    ' text. The exception lands in the Catch and ends the loop, so later rows are
-                    ' not listed.
-                    osItem.Text = FormatCurrency(dr.Item("ColAmt") & "")
+                    ' A DBNull or empty amount shows as 0, so the rows after it are listed too.
+                    osItem.Text = FormatCurrency(Amount(dr.Item("ColAmt")))
                     oItem.SubItems.Add(osItem)
                     lv.Items.Add(oItem)
                 Next
@@ -86,7 +84,7 @@ Public Class frmReportColl
                     osItem.Text = dr.Item("ColDay") & ""
                     oItem.SubItems.Add(osItem)
                     osItem = New ListViewItem.ListViewSubItem
-                    osItem.Text = FormatCurrency(dr.Item("ColAmt") & "")
+                    osItem.Text = FormatCurrency(Amount(dr.Item("ColAmt")))
                     oItem.SubItems.Add(osItem)
                     lv.Items.Add(oItem)
                 Next
@@ -129,7 +127,7 @@ Public Class frmReportColl
                     osItem.Text = dr.Item("ColDay") & ""
                     oItem.SubItems.Add(osItem)
                     osItem = New ListViewItem.ListViewSubItem
-                    osItem.Text = FormatCurrency(dr.Item("ColAmt") & "")
+                    osItem.Text = FormatCurrency(Amount(dr.Item("ColAmt")))
                     oItem.SubItems.Add(osItem)
                     lv.Items.Add(oItem)
                 Next
@@ -170,7 +168,7 @@ Public Class frmReportColl
                     osItem.Text = dr.Item("ColDay") & ""
                     oItem.SubItems.Add(osItem)
                     osItem = New ListViewItem.ListViewSubItem
-                    osItem.Text = FormatCurrency(dr.Item("ColAmt") & "")
+                    osItem.Text = FormatCurrency(Amount(dr.Item("ColAmt")))
                     oItem.SubItems.Add(osItem)
                     lv.Items.Add(oItem)
                 Next

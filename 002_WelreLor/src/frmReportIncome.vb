@@ -34,19 +34,19 @@ Public Class frmReportIncome
                 oItem.Text = CStr(I("ToDate"))
 
                 osItem = New ListViewItem.ListViewSubItem
-                osItem.Text = FormatCurrency(I("Charge") & "")
+                osItem.Text = FormatCurrency(Amount(I("Charge")))
                 oItem.SubItems.Add(osItem)
 
                 osItem = New ListViewItem.ListViewSubItem
-                osItem.Text = FormatCurrency(I("Print") & "")
+                osItem.Text = FormatCurrency(Amount(I("Print")))
                 oItem.SubItems.Add(osItem)
 
                 osItem = New ListViewItem.ListViewSubItem
-                osItem.Text = FormatCurrency(I("Photostat") & "")
+                osItem.Text = FormatCurrency(Amount(I("Photostat")))
                 oItem.SubItems.Add(osItem)
 
                 osItem = New ListViewItem.ListViewSubItem
-                osItem.Text = FormatCurrency(I("FNB") & "")
+                osItem.Text = FormatCurrency(Amount(I("FNB")))
                 oItem.SubItems.Add(osItem)
 
                 lv.Items.Add(oItem)
@@ -90,19 +90,19 @@ Public Class frmReportIncome
                 oItem.Text = CStr(I("ToDate"))
 
                 osItem = New ListViewItem.ListViewSubItem
-                osItem.Text = FormatCurrency(I("Charge") & "")
+                osItem.Text = FormatCurrency(Amount(I("Charge")))
                 oItem.SubItems.Add(osItem)
 
                 osItem = New ListViewItem.ListViewSubItem
-                osItem.Text = FormatCurrency(I("Print") & "")
+                osItem.Text = FormatCurrency(Amount(I("Print")))
                 oItem.SubItems.Add(osItem)
 
                 osItem = New ListViewItem.ListViewSubItem
-                osItem.Text = FormatCurrency(I("Photostat") & "")
+                osItem.Text = FormatCurrency(Amount(I("Photostat")))
                 oItem.SubItems.Add(osItem)
 
                 osItem = New ListViewItem.ListViewSubItem
-                osItem.Text = FormatCurrency(I("FNB") & "")
+                osItem.Text = FormatCurrency(Amount(I("FNB")))
                 oItem.SubItems.Add(osItem)
 
                 lv.Items.Add(oItem)
@@ -136,6 +136,7 @@ Public Class frmReportIncome
         modDBCon.DBAdapter.SelectCommand = New OleDbCommand("Select * from TPC where DateValue(ToDate) = ?", modDBCon.DBConn)
         modDBCon.DBAdapter.SelectCommand.Parameters.Add("@ToDate", OleDbType.Date).Value = dtpSort.Value.Date
         modDBCon.DBAdapter.Fill(modDBCon.DBSet)
+        modDBCon.CloseDBConn()
 
         ' This uses the same filter and parameter as FillListByDate, so the total is shown only
         ' when the list has rows.
@@ -187,6 +188,7 @@ Public Class frmReportIncome
             End If
         End While
 
+        modDBCon.DBRead.Close()
         modDBCon.DBCommand.Dispose()
         modDBCon.CloseDBConn()
 

@@ -51,10 +51,10 @@ Public Class frmReportPC
                 osItem = New ListViewItem.ListViewSubItem
                 ' FormatCurrency uses the current Windows culture's currency symbol and decimal
                 ' places.
-                osItem.Text = FormatCurrency((Row.Item("Charge") & ""))
+                osItem.Text = FormatCurrency(Amount(Row.Item("Charge")))
                 oItem.SubItems.Add(osItem)
                 osItem = New ListViewItem.ListViewSubItem
-                osItem.Text = FormatCurrency((Row.Item("Paid") & ""))
+                osItem.Text = FormatCurrency(Amount(Row.Item("Paid")))
                 oItem.SubItems.Add(osItem)
                 osItem = New ListViewItem.ListViewSubItem
                 osItem.Text = Row.Item("PCNote") & ""
@@ -95,10 +95,10 @@ Public Class frmReportPC
                 osItem.Text = Row.Item("PCNo") & ""
                 oItem.SubItems.Add(osItem)
                 osItem = New ListViewItem.ListViewSubItem
-                osItem.Text = FormatCurrency((Row.Item("Charge") & ""))
+                osItem.Text = FormatCurrency(Amount(Row.Item("Charge")))
                 oItem.SubItems.Add(osItem)
                 osItem = New ListViewItem.ListViewSubItem
-                osItem.Text = FormatCurrency((Row.Item("Paid") & ""))
+                osItem.Text = FormatCurrency(Amount(Row.Item("Paid")))
                 oItem.SubItems.Add(osItem)
                 osItem = New ListViewItem.ListViewSubItem
                 osItem.Text = Row.Item("PCNote") & ""
@@ -143,10 +143,10 @@ Public Class frmReportPC
                     osItem.Text = Row.Item("PCNo") & ""
                     oItem.SubItems.Add(osItem)
                     osItem = New ListViewItem.ListViewSubItem
-                    osItem.Text = FormatCurrency((Row.Item("Charge") & ""))
+                    osItem.Text = FormatCurrency(Amount(Row.Item("Charge")))
                     oItem.SubItems.Add(osItem)
                     osItem = New ListViewItem.ListViewSubItem
-                    osItem.Text = FormatCurrency((Row.Item("Paid") & ""))
+                    osItem.Text = FormatCurrency(Amount(Row.Item("Paid")))
                     oItem.SubItems.Add(osItem)
                     osItem = New ListViewItem.ListViewSubItem
                     osItem.Text = Row.Item("PCNote") & ""
@@ -190,10 +190,10 @@ Public Class frmReportPC
                 osItem.Text = Row.Item("PCNo") & ""
                 oItem.SubItems.Add(osItem)
                 osItem = New ListViewItem.ListViewSubItem
-                osItem.Text = FormatCurrency((Row.Item("Charge") & ""))
+                osItem.Text = FormatCurrency(Amount(Row.Item("Charge")))
                 oItem.SubItems.Add(osItem)
                 osItem = New ListViewItem.ListViewSubItem
-                osItem.Text = FormatCurrency((Row.Item("Paid") & ""))
+                osItem.Text = FormatCurrency(Amount(Row.Item("Paid")))
                 oItem.SubItems.Add(osItem)
                 osItem = New ListViewItem.ListViewSubItem
                 osItem.Text = Row.Item("PCNote") & ""
@@ -223,6 +223,7 @@ Public Class frmReportPC
         DBAdapter.SelectCommand = New OleDbCommand("Select * from TPCUse where DateValue(UseDate) = ?", DBConn)
         DBAdapter.SelectCommand.Parameters.AddWithValue("@UseDate", dtpTo.Value.Date)
         DBAdapter.Fill(DBSet)
+        CloseDBConn()
         ' Sum over no rows yields null, which FormatCurrency cannot format; the sum methods then
         ' leave the labels as they are, so the "0" set here is what stays on screen.
         If DBSet.Tables(0).Rows.Count = 0 Then
@@ -398,6 +399,7 @@ Public Class frmReportPC
         DBAdapter.SelectCommand = New OleDbCommand("Select * from TPCUse where UseDay = ?", DBConn)
         DBAdapter.SelectCommand.Parameters.AddWithValue("@UseDay", cboDay.Text)
         DBAdapter.Fill(DBSet)
+        CloseDBConn()
         If DBSet.Tables(0).Rows.Count = 0 Then
             MsgBox("No record found.")
             lblCharge.Text = "0"
@@ -420,6 +422,8 @@ Public Class frmReportPC
         Do While DBRead.Read
             cboUser.Items.Add(DBRead.Item("UserName"))
         Loop
+        DBRead.Close()
+        CloseDBConn()
     End Sub
     ''' <summary>
     ''' Here the totals are computed before the row check, so when no rows match, the "0" reset
@@ -436,6 +440,7 @@ Public Class frmReportPC
         DBAdapter.SelectCommand = New OleDbCommand("Select * from TPCUse where UserName = ?", DBConn)
         DBAdapter.SelectCommand.Parameters.AddWithValue("@UserName", cboUser.Text)
         DBAdapter.Fill(DBSet)
+        CloseDBConn()
         If DBSet.Tables(0).Rows.Count = 0 Then
             MsgBox("No record found.")
             lblCharge.Text = "0"

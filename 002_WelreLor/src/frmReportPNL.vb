@@ -41,7 +41,8 @@ Public Class frmReportPNL
         Catch ex As Exception
             lblColl.Text = "0"
         End Try
-
+        DBRead.Close()
+        CloseDBConn()
     End Sub
 
     Private Sub CalcCollAll()
@@ -56,6 +57,8 @@ Public Class frmReportPNL
         Catch ex As Exception
             lblColl.Text = "0"
         End Try
+        DBRead.Close()
+        CloseDBConn()
     End Sub
 
     Private Sub CalcBill()
@@ -71,7 +74,8 @@ Public Class frmReportPNL
         Catch ex As Exception
             lblBill.Text = "0"
         End Try
-
+        DBRead.Close()
+        CloseDBConn()
     End Sub
 
     Private Sub CalcBillAll()
@@ -86,6 +90,8 @@ Public Class frmReportPNL
         Catch ex As Exception
             lblBill.Text = "0"
         End Try
+        DBRead.Close()
+        CloseDBConn()
     End Sub
 
     Private Sub CalcIncome()

@@ -5,6 +5,12 @@
 Public Class frmTransfer
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
         Dim i As Integer
+        ' A transfer needs the free PC it goes to.
+        If Not (radPC1.Checked Or radPC2.Checked Or radPC3.Checked Or radPC4.Checked Or radPC5.Checked Or radPC6.Checked Or
+                radPC7.Checked Or radPC8.Checked Or radPC9.Checked Or radPC10.Checked Or radPC11.Checked) Then
+            MsgBox("Select the PC to transfer to.")
+            Exit Sub
+        End If
         ' MsgBox returns a MsgBoxResult, so comparing it with vbCancel works even though it is
         ' stored in an Integer.
         i = MsgBox("Sure to transfer computer?", vbOKCancel)
@@ -20,54 +26,66 @@ Public Class frmTransfer
             ' If lblPC matches none of the names below, no old station is stopped, but a selected
             ' one is still started.
             frmPC1.StopPC()
+            ' The session, with its amounts, goes on at the new PC, so the old row gets none of its
+            ' figures, neither on a later Close nor at the next start.
+            frmPC1.lblID.Text = ""
             frmPC1.Close()
 
         ElseIf lblPC.Text = "PC-02" Then
             frmPC2.StopPC()
+            frmPC2.lblID.Text = ""
             frmPC2.Close()
 
         ElseIf lblPC.Text = "PC-03" Then
             frmPC3.StopPC()
+            frmPC3.lblID.Text = ""
             frmPC3.Close()
 
         ElseIf lblPC.Text = "PC-04" Then
             frmPC4.StopPC()
+            frmPC4.lblID.Text = ""
             frmPC4.Close()
 
         ElseIf lblPC.Text = "PC-05" Then
             frmPC5.StopPC()
+            frmPC5.lblID.Text = ""
             frmPC5.Close()
 
         ElseIf lblPC.Text = "PC-06" Then
             frmPC6.StopPC()
+            frmPC6.lblID.Text = ""
             frmPC6.Close()
 
         ElseIf lblPC.Text = "PC-07" Then
             frmPC7.StopPC()
+            frmPC7.lblID.Text = ""
             frmPC7.Close()
 
         ElseIf lblPC.Text = "PC-08" Then
             frmPC8.StopPC()
+            frmPC8.lblID.Text = ""
             frmPC8.Close()
 
         ElseIf lblPC.Text = "PC-09" Then
             frmPC9.StopPC()
+            frmPC9.lblID.Text = ""
             frmPC9.Close()
 
         ElseIf lblPC.Text = "PC-10" Then
             frmPC10.StopPC()
+            frmPC10.lblID.Text = ""
             frmPC10.Close()
 
         ElseIf lblPC.Text = "PC-11" Then
             frmPC11.StopPC()
+            frmPC11.lblID.Text = ""
             frmPC11.Close()
         End If
 
         'To transfer the duration to another computer
         If radPC1.Checked = True Then
-            ' If no station is selected, the old one has already been stopped at this point and
-            ' none is started. The fields are written after StartPC, so they end up holding the
-            ' transferred values even if StartPC sets them.
+            ' The fields are written after StartPC, so they end up holding the transferred values
+            ' even if StartPC sets them.
             frmPC1.StartPC()
             ' The duration label goes into txtTraCharge, and each label maps to the field of the
             ' same name on the target.
