@@ -10,7 +10,7 @@ Module modGen
 
     ''' <summary>The amount a report shows for a column: an empty or Null one is 0.</summary>
     Public Function Amount(ByVal value As Object) As Object
-        If IsDBNull(value) OrElse value & "" = "" Then Return 0
+        If value & "" = "" Then Return 0
         Return value
     End Function
 
