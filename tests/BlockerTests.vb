@@ -137,7 +137,7 @@ Public Class BlockerTests
                     pwd.Show()
                     pwd.txtPwd.Text = "admin"
                     Click(pwd.btnOK)
-                    Click(main.btnClose)
+                    Click(main.btnMin)
                     Assert.False(main.Visible)
                     Pump(1000)
                     Xdo.Click("panel")

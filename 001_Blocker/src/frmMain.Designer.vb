@@ -25,12 +25,12 @@ Partial Class frmMain
         Me.components = New System.ComponentModel.Container()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmMain))
         Me.lst = New System.Windows.Forms.ListBox()
-        Me.btnDel = New System.Windows.Forms.Button()
+        Me.btnManage = New System.Windows.Forms.Button()
         Me.TabControl1 = New System.Windows.Forms.TabControl()
         Me.TabPage1 = New System.Windows.Forms.TabPage()
         Me.btnExit = New System.Windows.Forms.Button()
         Me.Label2 = New System.Windows.Forms.Label()
-        Me.btnClose = New System.Windows.Forms.Button()
+        Me.btnMin = New System.Windows.Forms.Button()
         Me.TabPage2 = New System.Windows.Forms.TabPage()
         Me.lblCurVersion = New System.Windows.Forms.Label()
         Me.Label1 = New System.Windows.Forms.Label()
@@ -56,16 +56,16 @@ Partial Class frmMain
         Me.lst.Sorted = True
         Me.lst.TabIndex = 7
         '
-        'btnDel
+        'btnManage
         '
-        Me.btnDel.Image = CType(resources.GetObject("btnDel.Image"), System.Drawing.Image)
-        Me.btnDel.ImageAlign = System.Drawing.ContentAlignment.TopCenter
-        Me.btnDel.Location = New System.Drawing.Point(242, 40)
-        Me.btnDel.Name = "btnDel"
-        Me.btnDel.Size = New System.Drawing.Size(75, 92)
-        Me.btnDel.TabIndex = 6
-        Me.btnDel.Text = "Manage"
-        Me.btnDel.UseVisualStyleBackColor = True
+        Me.btnManage.Image = CType(resources.GetObject("btnManage.Image"), System.Drawing.Image)
+        Me.btnManage.ImageAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.btnManage.Location = New System.Drawing.Point(242, 40)
+        Me.btnManage.Name = "btnManage"
+        Me.btnManage.Size = New System.Drawing.Size(75, 92)
+        Me.btnManage.TabIndex = 6
+        Me.btnManage.Text = "Manage"
+        Me.btnManage.UseVisualStyleBackColor = True
         '
         'TabControl1
         '
@@ -83,9 +83,9 @@ Partial Class frmMain
         Me.TabPage1.Controls.Add(Me.link)
         Me.TabPage1.Controls.Add(Me.btnExit)
         Me.TabPage1.Controls.Add(Me.Label2)
-        Me.TabPage1.Controls.Add(Me.btnClose)
+        Me.TabPage1.Controls.Add(Me.btnMin)
         Me.TabPage1.Controls.Add(Me.lst)
-        Me.TabPage1.Controls.Add(Me.btnDel)
+        Me.TabPage1.Controls.Add(Me.btnManage)
         Me.TabPage1.Location = New System.Drawing.Point(4, 22)
         Me.TabPage1.Name = "TabPage1"
         Me.TabPage1.Padding = New System.Windows.Forms.Padding(3)
@@ -112,16 +112,16 @@ Partial Class frmMain
         Me.Label2.TabIndex = 9
         Me.Label2.Text = "List of Blocked Applications"
         '
-        'btnClose
+        'btnMin
         '
-        Me.btnClose.Image = CType(resources.GetObject("btnClose.Image"), System.Drawing.Image)
-        Me.btnClose.ImageAlign = System.Drawing.ContentAlignment.BottomCenter
-        Me.btnClose.Location = New System.Drawing.Point(242, 135)
-        Me.btnClose.Name = "btnClose"
-        Me.btnClose.Size = New System.Drawing.Size(75, 92)
-        Me.btnClose.TabIndex = 4
-        Me.btnClose.Text = "Minimize"
-        Me.btnClose.UseVisualStyleBackColor = True
+        Me.btnMin.Image = CType(resources.GetObject("btnMin.Image"), System.Drawing.Image)
+        Me.btnMin.ImageAlign = System.Drawing.ContentAlignment.BottomCenter
+        Me.btnMin.Location = New System.Drawing.Point(242, 135)
+        Me.btnMin.Name = "btnMin"
+        Me.btnMin.Size = New System.Drawing.Size(75, 92)
+        Me.btnMin.TabIndex = 4
+        Me.btnMin.Text = "Minimize"
+        Me.btnMin.UseVisualStyleBackColor = True
         '
         'TabPage2
         '
@@ -251,11 +251,11 @@ Partial Class frmMain
 
     End Sub
     Friend WithEvents lst As System.Windows.Forms.ListBox
-    Friend WithEvents btnDel As System.Windows.Forms.Button
+    Friend WithEvents btnManage As System.Windows.Forms.Button
     Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
     Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
     Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
-    Friend WithEvents btnClose As System.Windows.Forms.Button
+    Friend WithEvents btnMin As System.Windows.Forms.Button
     Friend WithEvents Timer1 As System.Windows.Forms.Timer
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents Label3 As System.Windows.Forms.Label

@@ -1,13 +1,13 @@
 Imports Microsoft.Win32
 
 Public Class frmMain
-    Private PAth As String = Application.StartupPath
+    Private Path As String = Application.StartupPath
     Private Sub frmMain_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' Closing is cancelled but for Windows shutting down, so the form cannot be shut by the user;
         ' only the End statements in btnExit_Click and btnUpdate_Click stop the program.
         If e.CloseReason <> CloseReason.WindowsShutDown Then e.Cancel = True
     End Sub
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         lblCurVersion.Text = My.Application.Info.Version.ToString
     End Sub
 
@@ -35,7 +35,7 @@ Public Class frmMain
         CloseDBConn()
     End Sub
 
-    Private Sub btnDel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDel.Click
+    Private Sub btnManage_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnManage.Click
         frmManage.ShowDialog()
     End Sub
 
@@ -48,7 +48,7 @@ Public Class frmMain
         End Try
     End Sub
 
-    Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
+    Private Sub btnMin_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMin.Click
 
         ' Hiding keeps Timer1 running, so monitoring continues while only the tray icon shows.
         frmPwd.nti.Visible = True
@@ -59,7 +59,7 @@ Public Class frmMain
         Try
             Dim key As RegistryKey = Registry.LocalMachine.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run", True)
             ' Windows runs the values of the Run key itself, not those of a subkey.
-            key.SetValue("Blocker", PAth & "\Blocker.exe")
+            key.SetValue("Blocker", Path & "\Blocker.exe")
         Catch ex As Exception
             MsgBox("Error Auto Start " & Err.Number & ":" & Err.Description)
             Exit Sub
@@ -68,7 +68,7 @@ Public Class frmMain
     Private Sub CreateAutoStart2()
         Try
             Dim key As RegistryKey = Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run", True)
-            key.SetValue("Blocker", PAth & "\Blocker.exe")
+            key.SetValue("Blocker", Path & "\Blocker.exe")
         Catch ex As Exception
             MsgBox("Error Auto Start " & Err.Number & ":" & Err.Description)
             Exit Sub

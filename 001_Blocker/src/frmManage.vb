@@ -6,7 +6,7 @@ Imports Microsoft.VisualBasic
 Public Class frmManage
 
     'retrieve the values from the database for the list programsbox
-    Private Sub frmRemove_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmManage_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         LoadList()
         LoadListBlock()
     End Sub
@@ -256,7 +256,7 @@ Public Class frmManage
 
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLeft.Click
+    Private Sub btnLeft_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLeft.Click
 
         If lstBlock.SelectedIndex = -1 Then
             MsgBox("Nothing to remove.")
