@@ -115,7 +115,7 @@ Public Class frmMain
 
                         ' The message shows on a thread of its own, so that Timer1 goes on blocking while it is open.
                         Dim message As String = "You do not have the permission to run this application. Consult the admin. " & "(" & getnametouseforblocking & ")"
-                        Call New Threading.Thread(Sub() MsgBox(message, MsgBoxStyle.Information, )).Start()
+                        Call New Threading.Thread(Sub() MsgBox(message, MsgBoxStyle.Information)).Start()
 
                         ' Leaves the loop after the first instance is killed, so one warning is
                         ' shown per name per tick; further instances of the same name are caught
@@ -146,9 +146,8 @@ Public Class frmMain
 
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
         Dim exitvalue As Integer
-        exitvalue = MsgBox("Blocker will stop monitoring if you exit. Sure to exit?", MsgBoxStyle.OkCancel, )
-        ' A value of 1 is the OK button.
-        If exitvalue = 1 Then
+        exitvalue = MsgBox("Blocker will stop monitoring if you exit. Sure to exit?", MsgBoxStyle.OkCancel)
+        If exitvalue = MsgBoxResult.Ok Then
             End
         End If
 
@@ -160,8 +159,8 @@ Public Class frmMain
 
     Private Sub btnUpdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUpdate.Click
         Dim exitvalue As Integer
-        exitvalue = MsgBox("Sytaza Blocker will cease monitoring for upgrade process. Sure to exit and proceed with upgrade?", MsgBoxStyle.OkCancel, )
-        If exitvalue = 1 Then
+        exitvalue = MsgBox("Sytaza Blocker will cease monitoring for upgrade process. Sure to exit and proceed with upgrade?", MsgBoxStyle.OkCancel)
+        If exitvalue = MsgBoxResult.Ok Then
             Try
                 ' If Start throws, End is never reached and monitoring carries on.
                 Process.Start(AppPath & "\Update.exe")
