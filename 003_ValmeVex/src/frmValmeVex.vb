@@ -34,7 +34,7 @@ Public Class frmValmeVex
     Dim ipAddress As IPAddress = Dns.Resolve(Dns.GetHostName()).AddressList(0)
 
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmValmeVex_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         lblMYIP.Text = ipAddress.ToString
 
@@ -50,7 +50,7 @@ Public Class frmValmeVex
 
     End Sub
 
-    Private Sub frmMouseMonitor_Activated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Activated
+    Private Sub frmValmeVex_Activated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Activated
 
     End Sub
     Sub shutdown()
@@ -126,10 +126,10 @@ Public Class frmValmeVex
 
     Sub unblockProg()
         Dim proc() As Process = Process.GetProcessesByName("Blocker")
-        Dim ab As Process
+        Dim p As Process
         Try
-            For Each ab In proc
-                ab.Kill()
+            For Each p In proc
+                p.Kill()
             Next
         Catch ex As Exception
 
@@ -182,72 +182,72 @@ Public Class frmValmeVex
                     Dim networkStream As NetworkStream = client.GetStream()
                     Dim reader As New StreamReader(networkStream)
 
-                    Dim RCD As String = reader.ReadLine()
+                    Dim receivedData As String = reader.ReadLine()
                     ' An unknown command, or none, is answered with an empty line, not an earlier reply.
                     returnedData = ""
 
-                    If RCD = "###SHUTDOWN###" Then
+                    If receivedData = "###SHUTDOWN###" Then
                         trShutdown = New Thread(AddressOf shutdown)
                         trShutdown.Start()
                         returnedData = "###OKSHUTDOWN###"
                     End If
 
-                    If RCD = "###REBOOT###" Then
+                    If receivedData = "###REBOOT###" Then
                         trReboot = New Thread(AddressOf reboot)
                         trReboot.Start()
                         returnedData = "###OKREBOOT###"
                     End If
 
-                    If RCD = "###LOGOFF###" Then
+                    If receivedData = "###LOGOFF###" Then
                         trLogOff = New Thread(AddressOf logoff)
                         trLogOff.Start()
                         returnedData = "###OKLOGOFF###"
                     End If
 
-                    If RCD = "###WARNING1###" Then
+                    If receivedData = "###WARNING1###" Then
                         trWarning = New Thread(AddressOf warningMessage)
                         trWarning.Start()
                         returnedData = "###OKWARNING1###"
                     End If
-                    If RCD = "###WARNING2###" Then
+                    If receivedData = "###WARNING2###" Then
                         trWarning2 = New Thread(AddressOf warningMessage2)
                         trWarning2.Start()
                         returnedData = "###OKWARNING2###"
                     End If
 
-                    If RCD = "###BLOCKSCREEN###" Then
+                    If receivedData = "###BLOCKSCREEN###" Then
                         trBlockScreen = New Thread(AddressOf blockScreen)
                         trBlockScreen.Start()
                         returnedData = "###OKBLOCKSCREEN###"
                     End If
 
-                    If RCD = "###STARTPC###" Then
+                    If receivedData = "###STARTPC###" Then
                         trStartPC = New Thread(AddressOf startPC)
                         trStartPC.Start()
                         returnedData = "###OKSTARTPC###"
                     End If
-                    If RCD = "###POPIN###" Then
+                    If receivedData = "###POPIN###" Then
                         trPopIn = New Thread(AddressOf popIn)
                         trPopIn.Start()
                         returnedData = "###OKPOPIN###"
                     End If
 
-                    If RCD = "###RAMPA###" Then
+                    If receivedData = "###RAMPA###" Then
                         trRampa = New Thread(AddressOf rampa)
                         trRampa.Start()
                         returnedData = "###OKRAMPA###"
                     End If
-                    If RCD = "###BLOCKPROGRAM###" Then
+                    If receivedData = "###BLOCKPROGRAM###" Then
                         trBlockProg = New Thread(AddressOf blockProg)
                         trBlockProg.Start()
                         returnedData = "###OKBLOCKPROGRAM###"
                     End If
-                    If RCD = "###UNBLOCKPROGRAM###" Then
+                    If receivedData = "###UNBLOCKPROGRAM###" Then
                         trUnblockProg = New Thread(AddressOf unblockProg)
                         trUnblockProg.Start()
                         returnedData = "###OKUNBLOCKPROGRAM###"
                     End If
-                    If RCD = "###UPDATECLIENT###" Then
+                    If receivedData = "###UPDATECLIENT###" Then
                         trUpdate = New Thread(AddressOf updateProg)
                         trUpdate.Start()
                         returnedData = "###OKUPDATECLIENT###"
