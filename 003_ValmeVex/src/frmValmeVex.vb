@@ -107,8 +107,6 @@ Public Class frmValmeVex
     End Sub
 
     Sub startPC()
-        Dim processStart() As System.Diagnostics.Process
-        processStart = System.Diagnostics.Process.GetProcessesByName("ValmeVex")
         booBlock = False
         Application.Exit()
         Application.Run()
@@ -159,9 +157,8 @@ Public Class frmValmeVex
     End Sub
     Sub ListenToServer()
         Dim running As Boolean
-        Dim localAdd As IPAddress = IPAddress.Parse(ipAddress.ToString)
         Dim portNumber As Integer = 63000
-        Dim listener As New TcpListener(localAdd, portNumber)
+        Dim listener As New TcpListener(ipAddress, portNumber)
 
 
         Try
