@@ -85,7 +85,6 @@ Public Class frmUpdate
 
     Private Sub CheckUpdate()
 
-        Dim outfile As String = AppPath & "\verWelreLor.txt"
         Me.Cursor = Cursors.WaitCursor
 
         Try
@@ -102,9 +101,8 @@ Public Class frmUpdate
 
     Private Sub unzipFile()
         Dim file As String = AppPath & "\WelreLor.zip"
-        Dim tdir As String = AppPath
         Try
-            unzip(file, tdir, True, True)
+            unzip(file, AppPath, True, True)
         Catch ex As Exception
             booFail = True
             MsgBox(Err.Description)
