@@ -6,7 +6,7 @@ Public Class frmCollection
     Private strMonth As String
     Private strYear As String
 
-    Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
+    Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
         Me.Close()
         Me.Dispose()
     End Sub

@@ -56,7 +56,7 @@ Public Class frmPC1
         If chkToStop.Checked = True Then CheckAlarm()
     End Sub
 
-    Private Sub btnStart_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnStart.Click
+    Private Sub btnStart_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnStart.Click
         StartPC()
     End Sub
 
@@ -161,7 +161,7 @@ Public Class frmPC1
         CloseDBConn()
     End Sub
 
-    Private Sub btnStop_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnStop.Click
+    Private Sub btnStop_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnStop.Click
         StopPC()
     End Sub
 

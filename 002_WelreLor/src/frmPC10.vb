@@ -12,7 +12,7 @@ Public Class frmPC10
     Private trSendMessage As System.Threading.Thread
 
 
-    Private Sub frmPC9_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmPC10_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         BindIPNo()
         ' booActive is public, so a caller can set it before the form loads to keep the idle clock
         ' from starting.
@@ -47,7 +47,7 @@ Public Class frmPC10
         End If
     End Sub
 
-    Private Sub btnStart_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnStart.Click
+    Private Sub btnStart_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnStart.Click
         StartPC()
     End Sub
 
@@ -142,7 +142,7 @@ Public Class frmPC10
         CloseDBConn()
     End Sub
 
-    Private Sub btnStop_Click_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnStop.Click
+    Private Sub btnStop_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnStop.Click
         StopPC()
     End Sub
 

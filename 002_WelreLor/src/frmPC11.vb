@@ -37,7 +37,7 @@ Public Class frmPC11
         End If
     End Sub
 
-    Private Sub btnStart_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnStart.Click
+    Private Sub btnStart_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnStart.Click
         Call StartPC()
     End Sub
 
@@ -127,7 +127,7 @@ Public Class frmPC11
         DBCommand.Dispose()
         Call CloseDBConn()
     End Sub
-    Private Sub btnStop_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnStop.Click
+    Private Sub btnStop_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnStop.Click
         Call StopPC()
     End Sub
     ''' <summary>

@@ -40,7 +40,7 @@ Public Class frmPC2
 
     End Sub
 
-    Private Sub btnStart_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnStart.Click
+    Private Sub btnStart_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnStart.Click
         StartPC()
     End Sub
 
@@ -137,7 +137,7 @@ Public Class frmPC2
         CloseDBConn()
     End Sub
 
-    Private Sub btnStop_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnStop.Click
+    Private Sub btnStop_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnStop.Click
         StopPC()
     End Sub
 
@@ -500,7 +500,7 @@ Public Class frmPC2
         frmTransfer.ShowDialog()
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBlock.Click
+    Private Sub btnBlock_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBlock.Click
         booUnlock = False
         booLock = False
         booWarn = False

@@ -53,7 +53,7 @@ Public Class frmPC3
 
     End Sub
 
-    Private Sub btnStart_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnStart.Click
+    Private Sub btnStart_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnStart.Click
         StartPC()
     End Sub
     ''' <summary>
@@ -145,7 +145,7 @@ Public Class frmPC3
         CloseDBConn()
     End Sub
 
-    Private Sub btnStop_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnStop.Click
+    Private Sub btnStop_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnStop.Click
         StopPC()
     End Sub
     ''' <summary>

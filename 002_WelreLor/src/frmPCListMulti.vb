@@ -232,7 +232,7 @@ Public Class frmPCListMulti
         ChangeView(View.LargeIcon)
     End Sub
 
-    Private Sub btnStart_Click_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnStart.Click
+    Private Sub btnStart_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnStart.Click
 
         If Trim(lblPCNo.Text) = "" Then
             MsgBox("Select PC No to start.")
@@ -523,10 +523,9 @@ Public Class frmPCListMulti
     End Sub
 
     ''' <summary>
-    ''' This is the Save button's handler. It writes paid, note and schedule flag for the PC in
-    ''' lblPCNo, then refreshes the list.
+    ''' Writes paid, note and schedule flag for the PC in lblPCNo, then refreshes the list.
     ''' </summary>
-    Private Sub btnClose_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSave.Click
+    Private Sub btnSave_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSave.Click
         If Trim(lblPCNo.Text) = "" Then
             MsgBox("Select PC No to save information.")
             Exit Sub
@@ -541,7 +540,7 @@ Public Class frmPCListMulti
         LoadDuration()
     End Sub
 
-    Private Sub btnClose_Click_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnClose.Click
+    Private Sub btnClose_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnClose.Click
         Me.Close()
 
     End Sub

@@ -311,9 +311,9 @@ Public Class frmReportColl
     End Sub
 
     ''' <summary>
-    ''' Handles btnByYear despite its name. It filters and totals by the year picker.
+    ''' Filters and totals by the year picker.
     ''' </summary>
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnByYear.Click
+    Private Sub btnByYear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnByYear.Click
         Call FillListByYear()
 
         DBSet = New DataSet

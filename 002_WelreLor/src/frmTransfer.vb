@@ -203,7 +203,7 @@ Public Class frmTransfer
         Me.Close()
     End Sub
 
-    Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
+    Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
         ' Cancel stops and starts nothing, so the session stays on its original station.
         Me.Close()
         Me.Dispose()
