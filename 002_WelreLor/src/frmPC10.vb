@@ -199,10 +199,10 @@ Public Class frmPC10
     ''' </summary>
     Public Sub SendMessage()
         Dim svrMessage As String
-        Dim tsClient As String = lblIP.Text 'ss server address
-        Dim liClientPort As Integer = 63000 'ss server port to use
+        Dim strAddress As String = lblIP.Text
+        Dim intPort As Integer = 63000
         Try
-            Dim myTcpClient As New TcpClient(tsClient, liClientPort)
+            Dim myTcpClient As New TcpClient(strAddress, intPort)
             Dim myNetworkStream As NetworkStream = myTcpClient.GetStream
             Dim myWriter As New StreamWriter(myNetworkStream)
             If booLock Then

@@ -230,99 +230,99 @@ Public Class frmPC5
         Dim strServer As String
         Dim intPort As Integer
 
-        Dim tcpCliExe As TcpClient
-        Dim netStrExe As NetworkStream
-        Dim SwExe As StreamWriter
-        Dim SrExe As StreamReader
+        Dim client As TcpClient
+        Dim stream As NetworkStream
+        Dim writer As StreamWriter
+        Dim reader As StreamReader
 
-        Dim ServerRetExe As String
+        Dim reply As String
 
         strServer = lblIP.Text
         intPort = 63000
 
         Try
-            tcpCliExe = New TcpClient(strServer, intPort)
-            netStrExe = tcpCliExe.GetStream()
-            SwExe = New StreamWriter(netStrExe)
+            client = New TcpClient(strServer, intPort)
+            stream = client.GetStream()
+            writer = New StreamWriter(stream)
             ' Each handler sets exactly one flag, so one command line is sent per connection. If
             ' several flags were set, all lines would be sent in this order, but only one reply
             ' would be read.
             If booLock = True Then
-                SwExe.WriteLine("###BLOCKSCREEN###")
+                writer.WriteLine("###BLOCKSCREEN###")
             End If
 
             If booUnlock = True Then
-                SwExe.WriteLine("###STARTPC###")
+                writer.WriteLine("###STARTPC###")
             End If
 
             If booWarn = True Then
-                SwExe.WriteLine("###WARNING1###")
+                writer.WriteLine("###WARNING1###")
             End If
 
             If booLogoff = True Then
-                SwExe.WriteLine("###LOGOFF###")
+                writer.WriteLine("###LOGOFF###")
             End If
 
             If booRestart = True Then
-                SwExe.WriteLine("###REBOOT###")
+                writer.WriteLine("###REBOOT###")
             End If
 
             If booShutdown = True Then
-                SwExe.WriteLine("###SHUTDOWN###")
+                writer.WriteLine("###SHUTDOWN###")
             End If
 
             If booBlock = True Then
-                SwExe.WriteLine("###BLOCKPROGRAM###")
+                writer.WriteLine("###BLOCKPROGRAM###")
             End If
 
             If booUnblock = True Then
-                SwExe.WriteLine("###UNBLOCKPROGRAM###")
+                writer.WriteLine("###UNBLOCKPROGRAM###")
             End If
 
             If booUpdate = True Then
-                SwExe.WriteLine("###UPDATECLIENT###")
+                writer.WriteLine("###UPDATECLIENT###")
             End If
 
             ' StreamWriter buffers its output. Without Flush the client receives nothing and
             ' ReadLine waits.
-            SwExe.Flush()
+            writer.Flush()
 
-            SrExe = New StreamReader(netStrExe)
+            reader = New StreamReader(stream)
             ' ReadLine blocks until the client answers or closes the connection. A closed
             ' connection returns Nothing, which falls to the Else message.
-            ServerRetExe = SrExe.ReadLine()
+            reply = reader.ReadLine()
 
-            If ServerRetExe = "###OKBLOCKSCREEN###" Then
+            If reply = "###OKBLOCKSCREEN###" Then
                 MsgBox("PC-5 Screen Locked!", MsgBoxStyle.Information, "Executed")
-            ElseIf ServerRetExe = "###OKSTARTPC###" Then
+            ElseIf reply = "###OKSTARTPC###" Then
                 MsgBox("PC-5 Screen Unlocked!", MsgBoxStyle.Information, "Executed")
-            ElseIf ServerRetExe = "###OKBLOCKPROGRAM###" Then
+            ElseIf reply = "###OKBLOCKPROGRAM###" Then
                 MsgBox("PC-5 Program Blocker Running!", MsgBoxStyle.Information, "Executed")
-            ElseIf ServerRetExe = "###OKUNBLOCKPROGRAM###" Then
+            ElseIf reply = "###OKUNBLOCKPROGRAM###" Then
                 MsgBox("PC-5 Program Blocker Terminated!", MsgBoxStyle.Information, "Executed")
-            ElseIf ServerRetExe = "###OKUPDATECLIENT###" Then
+            ElseIf reply = "###OKUPDATECLIENT###" Then
                 MsgBox("PC-5 client is being update!", MsgBoxStyle.Information, "Updated!")
-            ElseIf ServerRetExe = "###OKWARNING1###" Then
+            ElseIf reply = "###OKWARNING1###" Then
                 MsgBox("PC-5 Warning Sent!", MsgBoxStyle.Information, "Executed")
-            ElseIf ServerRetExe = "###OKWARNING2###" Then
+            ElseIf reply = "###OKWARNING2###" Then
                 MsgBox("PC-5 Warning Sent!", MsgBoxStyle.Information, "Executed")
-            ElseIf ServerRetExe = "###OKSHUTDOWN###" Then
+            ElseIf reply = "###OKSHUTDOWN###" Then
                 MsgBox("PC-5  Shut Down!", MsgBoxStyle.Information, "Executed")
-            ElseIf ServerRetExe = "###OKREBOOT###" Then
+            ElseIf reply = "###OKREBOOT###" Then
                 MsgBox("PC-5  Restart!", MsgBoxStyle.Information, "Executed")
-            ElseIf ServerRetExe = "###OKLOGOFF###" Then
+            ElseIf reply = "###OKLOGOFF###" Then
                 MsgBox("PC-5  Logoff!", MsgBoxStyle.Information, "Executed")
-            ElseIf ServerRetExe = "###OKRAMPA###" Then
+            ElseIf reply = "###OKRAMPA###" Then
                 MsgBox("RAMPA!", MsgBoxStyle.Information, "Executed")
-            ElseIf ServerRetExe = "###NOBLOCKER###" Then
+            ElseIf reply = "###NOBLOCKER###" Then
                 MsgBox("Error to run blocker program on PC-5!", MsgBoxStyle.Information, "Failed!")
             Else
                 MsgBox("Executed on PC-5!", MsgBoxStyle.Information, "Executed")
             End If
 
-            SrExe.Close()
-            SwExe.Close()
-            netStrExe.Close()
+            reader.Close()
+            writer.Close()
+            stream.Close()
 
         Catch ex As Exception
             MsgBox(ex.Message)

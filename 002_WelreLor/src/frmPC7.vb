@@ -214,7 +214,7 @@ Public Class frmPC7
     ''' Any reply that is not listed falls through to the generic "Executed" box.
     ''' </summary>
     Public Sub SendMessage()
-        Dim strip As String = lblIP.Text
+        Dim strIP As String = lblIP.Text
         Dim intPort As Integer = 63000
 
         Dim client As TcpClient
@@ -224,7 +224,7 @@ Public Class frmPC7
         Dim writer As StreamWriter
 
         Try
-            client = New TcpClient(strip, intPort)
+            client = New TcpClient(strIP, intPort)
             stream = client.GetStream
             writer = New StreamWriter(stream)
 

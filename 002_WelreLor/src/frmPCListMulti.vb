@@ -844,12 +844,12 @@ Public Class frmPCListMulti
         booBlock = False
         booUnblock = False
 
-        Dim myVar As Integer
+        Dim response As Integer
         ' The flags are already set before this question. Answering No leaves them set without
         ' sending anything, and the next remote button overwrites them.
-        myVar = MsgBox("Sure to update client? It may take a while.", MsgBoxStyle.YesNo)
+        response = MsgBox("Sure to update client? It may take a while.", MsgBoxStyle.YesNo)
 
-        If myVar = vbYes Then
+        If response = vbYes Then
             Try
                 Cursor = Cursors.WaitCursor
                 trSendMessage = New Thread(AddressOf Me.SendMessage)

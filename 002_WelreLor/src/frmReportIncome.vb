@@ -27,35 +27,35 @@ Public Class frmReportIncome
         ' Clearing here stops repeated clicks from appending duplicate rows.
         lv.Items.Clear()
 
-        Dim I As DataRow
+        Dim dr As DataRow
         If modDBCon.DBSet IsNot Nothing Then
-            For Each I In modDBCon.DBSet.Tables(0).Rows
+            For Each dr In modDBCon.DBSet.Tables(0).Rows
                 oItem = New ListViewItem
-                oItem.Text = CStr(I("ToDate"))
+                oItem.Text = CStr(dr("ToDate"))
 
                 osItem = New ListViewItem.ListViewSubItem
-                osItem.Text = FormatCurrency(Amount(I("Charge")))
+                osItem.Text = FormatCurrency(Amount(dr("Charge")))
                 oItem.SubItems.Add(osItem)
 
                 osItem = New ListViewItem.ListViewSubItem
-                osItem.Text = FormatCurrency(Amount(I("Print")))
+                osItem.Text = FormatCurrency(Amount(dr("Print")))
                 oItem.SubItems.Add(osItem)
 
                 osItem = New ListViewItem.ListViewSubItem
-                osItem.Text = FormatCurrency(Amount(I("Photostat")))
+                osItem.Text = FormatCurrency(Amount(dr("Photostat")))
                 oItem.SubItems.Add(osItem)
 
                 osItem = New ListViewItem.ListViewSubItem
-                osItem.Text = FormatCurrency(Amount(I("FNB")))
+                osItem.Text = FormatCurrency(Amount(dr("FNB")))
                 oItem.SubItems.Add(osItem)
 
                 lv.Items.Add(oItem)
 
-            Next I
+            Next dr
 
         End If
 
-        I = Nothing
+        dr = Nothing
         modDBCon.DBSet.Dispose()
         modDBCon.DBAdapter.Dispose()
 
@@ -83,35 +83,35 @@ Public Class frmReportIncome
 
         lv.Items.Clear()
 
-        Dim I As DataRow
+        Dim dr As DataRow
         If modDBCon.DBSet IsNot Nothing Then
-            For Each I In modDBCon.DBSet.Tables(0).Rows
+            For Each dr In modDBCon.DBSet.Tables(0).Rows
                 oItem = New ListViewItem
-                oItem.Text = CStr(I("ToDate"))
+                oItem.Text = CStr(dr("ToDate"))
 
                 osItem = New ListViewItem.ListViewSubItem
-                osItem.Text = FormatCurrency(Amount(I("Charge")))
+                osItem.Text = FormatCurrency(Amount(dr("Charge")))
                 oItem.SubItems.Add(osItem)
 
                 osItem = New ListViewItem.ListViewSubItem
-                osItem.Text = FormatCurrency(Amount(I("Print")))
+                osItem.Text = FormatCurrency(Amount(dr("Print")))
                 oItem.SubItems.Add(osItem)
 
                 osItem = New ListViewItem.ListViewSubItem
-                osItem.Text = FormatCurrency(Amount(I("Photostat")))
+                osItem.Text = FormatCurrency(Amount(dr("Photostat")))
                 oItem.SubItems.Add(osItem)
 
                 osItem = New ListViewItem.ListViewSubItem
-                osItem.Text = FormatCurrency(Amount(I("FNB")))
+                osItem.Text = FormatCurrency(Amount(dr("FNB")))
                 oItem.SubItems.Add(osItem)
 
                 lv.Items.Add(oItem)
 
-            Next I
+            Next dr
 
         End If
 
-        I = Nothing
+        dr = Nothing
         modDBCon.DBSet.Dispose()
         modDBCon.DBAdapter.Dispose()
 

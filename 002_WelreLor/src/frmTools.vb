@@ -28,10 +28,10 @@ Public Class frmTools
             If iRes = MsgBoxResult.No Then
                 MsgBox("Reset has been aborted.")
             ElseIf iRes = MsgBoxResult.Yes Then
-                Dim iRes_2 As Integer = MsgBox("Data cannot be recovered after reset!" & vbNewLine & "Confirm to reset?", MsgBoxStyle.YesNo)
+                Dim iConfirm As Integer = MsgBox("Data cannot be recovered after reset!" & vbNewLine & "Confirm to reset?", MsgBoxStyle.YesNo)
                 ' Only a second Yes runs the reset. Answering No here leaves the data untouched
                 ' and shows no message.
-                If iRes_2 = MsgBoxResult.Yes Then
+                If iConfirm = MsgBoxResult.Yes Then
                     Me.Cursor = Cursors.WaitCursor
                     ResetData()
                     Me.Cursor = Cursors.Default
