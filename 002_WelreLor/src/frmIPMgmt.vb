@@ -215,7 +215,6 @@ Public Class frmIPMgmt
 
         DBAdapter.SelectCommand = New System.Data.OleDb.OleDbCommand("Select PCNo from TPC", DBConn)
         DBAdapter.Fill(DBSet)
-        Dim pcCount As Object = DBSet.Tables(0).Rows.Count
         ' booFree becomes True only when TPC holds exactly five rows.
         If DBSet.Tables(0).Rows.Count = 5 Then
             booFree = True
@@ -274,14 +273,9 @@ Public Class frmIPMgmt
 
     Private Sub lv_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lv.Click
         ' Columns 0, 1 and 2 hold PCNo, IPAdd and TID, matching the order LoadList adds them.
-        Dim pc As Object = lv.SelectedItems(0).SubItems(0).Text
-        Dim ip As Object = lv.SelectedItems(0).SubItems(1).Text
-        Dim tid As Object = lv.SelectedItems(0).SubItems(2).Text
-
-
-        txtPCNo.Text = pc
-        txtIPAdd.Text = ip
-        txtTID.Text = tid
+        txtPCNo.Text = lv.SelectedItems(0).SubItems(0).Text
+        txtIPAdd.Text = lv.SelectedItems(0).SubItems(1).Text
+        txtTID.Text = lv.SelectedItems(0).SubItems(2).Text
 
     End Sub
 

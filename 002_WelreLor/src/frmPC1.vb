@@ -228,29 +228,18 @@ Public Class frmPC1
             Dim NetworkStream As NetworkStream = ClientSocket.GetStream()
             Dim sWriter As New StreamWriter(NetworkStream)
             Dim sReader As StreamReader
-            Dim strLock As String
-            Dim strUnlock As String
-            Dim strWarn As String
-            Dim strLogoff As String
-            Dim strRestart As String
-            Dim strShutdown As String
             Dim strReturn As String
-            Dim strBlock As String
-            Dim strUnblock As String
-            Dim strUpdate As String
-            Dim strPopIn As String
-            Dim ret As Integer
 
-            If booLock Then strLock = "###BLOCKSCREEN###" : sWriter.WriteLine(strLock)
-            If booUnlock Then strUnlock = "###STARTPC###" : sWriter.WriteLine(strUnlock)
-            If booWarn Then strWarn = "###WARNING1###" : sWriter.WriteLine(strWarn)
-            If booLogoff Then strLogoff = "###LOGOFF###" : sWriter.WriteLine(strLogoff)
-            If booRestart Then strRestart = "###REBOOT###" : sWriter.WriteLine(strRestart)
-            If booShutdown Then strShutdown = "###SHUTDOWN###" : sWriter.WriteLine(strShutdown)
-            If booBlock Then strBlock = "###BLOCKPROGRAM###" : sWriter.WriteLine(strBlock)
-            If booUnblock Then strUnblock = "###UNBLOCKPROGRAM###" : sWriter.WriteLine(strUnblock)
-            If booUpdate Then strUpdate = "###UPDATECLIENT###" : sWriter.WriteLine(strUpdate)
-            If booPopIn Then strPopIn = "###POPIN###" : sWriter.WriteLine(strPopIn)
+            If booLock Then sWriter.WriteLine("###BLOCKSCREEN###")
+            If booUnlock Then sWriter.WriteLine("###STARTPC###")
+            If booWarn Then sWriter.WriteLine("###WARNING1###")
+            If booLogoff Then sWriter.WriteLine("###LOGOFF###")
+            If booRestart Then sWriter.WriteLine("###REBOOT###")
+            If booShutdown Then sWriter.WriteLine("###SHUTDOWN###")
+            If booBlock Then sWriter.WriteLine("###BLOCKPROGRAM###")
+            If booUnblock Then sWriter.WriteLine("###UNBLOCKPROGRAM###")
+            If booUpdate Then sWriter.WriteLine("###UPDATECLIENT###")
+            If booPopIn Then sWriter.WriteLine("###POPIN###")
 
             ' StreamWriter buffers, so without this flush the commands stay local and ReadLine
             ' below waits for a reply that never comes.
@@ -261,33 +250,33 @@ Public Class frmPC1
             strReturn = sReader.ReadLine()
 
             If strReturn = "###OKBLOCKSCREEN###" Then
-                ret = MsgBox("PC-1 Screen Locked!", vbInformation + vbOKOnly, "Executed")
+                MsgBox("PC-1 Screen Locked!", vbInformation + vbOKOnly, "Executed")
             ElseIf strReturn = "###OKSTARTPC###" Then
-                ret = MsgBox("PC-1 Screen Unlocked!", vbInformation + vbOKOnly, "Executed")
+                MsgBox("PC-1 Screen Unlocked!", vbInformation + vbOKOnly, "Executed")
             ElseIf strReturn = "###OKBLOCKPROGRAM###" Then
-                ret = MsgBox("PC-1 Program Blocker Running!", vbInformation + vbOKOnly, "Executed")
+                MsgBox("PC-1 Program Blocker Running!", vbInformation + vbOKOnly, "Executed")
             ElseIf strReturn = "###OKUNBLOCKPROGRAM###" Then
-                ret = MsgBox("PC-1 Program Blocker Terminated!", vbInformation + vbOKOnly, "Executed")
+                MsgBox("PC-1 Program Blocker Terminated!", vbInformation + vbOKOnly, "Executed")
             ElseIf strReturn = "###OKUPDATECLIENT###" Then
-                ret = MsgBox("PC-1 client is being updated!", vbInformation + vbOKOnly, "Updated")
+                MsgBox("PC-1 client is being updated!", vbInformation + vbOKOnly, "Updated")
             ElseIf strReturn = "###OKWARNING1###" Then
-                ret = MsgBox("PC-1 Warning Sent!", vbInformation + vbOKOnly, "Executed")
+                MsgBox("PC-1 Warning Sent!", vbInformation + vbOKOnly, "Executed")
             ElseIf strReturn = "###OKWARNING2###" Then
-                ret = MsgBox("PC-1 Warning Sent!", vbInformation + vbOKOnly, "Executed")
+                MsgBox("PC-1 Warning Sent!", vbInformation + vbOKOnly, "Executed")
             ElseIf strReturn = "###OKSHUTDOWN###" Then
-                ret = MsgBox("PC-1 Shut Down!", vbInformation + vbOKOnly, "Executed")
+                MsgBox("PC-1 Shut Down!", vbInformation + vbOKOnly, "Executed")
             ElseIf strReturn = "###OKREBOOT###" Then
-                ret = MsgBox("PC-1 Restart!", vbInformation + vbOKOnly, "Executed")
+                MsgBox("PC-1 Restart!", vbInformation + vbOKOnly, "Executed")
             ElseIf strReturn = "###OKLOGOFF###" Then
-                ret = MsgBox("PC-1 Logoff!", vbInformation + vbOKOnly, "Executed")
+                MsgBox("PC-1 Logoff!", vbInformation + vbOKOnly, "Executed")
             ElseIf strReturn = "###OKRAMPA###" Then
-                ret = MsgBox("RAMPA!", vbInformation + vbOKOnly, "Executed")
+                MsgBox("RAMPA!", vbInformation + vbOKOnly, "Executed")
             ElseIf strReturn = "###NOBLOCKER###" Then
-                ret = MsgBox("Error to run blocker program on PC-1!", vbInformation + vbOKOnly, "Failed!")
+                MsgBox("Error to run blocker program on PC-1!", vbInformation + vbOKOnly, "Failed!")
             ElseIf strReturn = "###OKPOPIN###" Then
-                ret = MsgBox("PC-1 will restart in 5 minutes!", vbInformation + vbOKOnly, "Executed")
+                MsgBox("PC-1 will restart in 5 minutes!", vbInformation + vbOKOnly, "Executed")
             Else
-                ret = MsgBox("Executed on PC-1!", vbInformation + vbOKOnly, "Executed")
+                MsgBox("Executed on PC-1!", vbInformation + vbOKOnly, "Executed")
             End If
 
 
@@ -296,8 +285,7 @@ Public Class frmPC1
             NetworkStream.Close()
 
         Catch ex As Exception
-            Dim ret As Integer
-            ret = MsgBox(ex.Message, vbOKOnly)
+            MsgBox(ex.Message, vbOKOnly)
         End Try
     End Sub
 

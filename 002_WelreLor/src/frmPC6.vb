@@ -643,11 +643,9 @@ Public Class frmPC6
         booBlock = False
         booUnblock = False
 
-        Dim strA As Integer
         Dim ans As MsgBoxResult
 
-        strA = MsgBox("Sure to update PC-6? It may take a while.", MsgBoxStyle.YesNo)
-        ans = strA
+        ans = MsgBox("Sure to update PC-6? It may take a while.", MsgBoxStyle.YesNo)
 
         If ans = MsgBoxResult.Yes Then
             Try

@@ -39,10 +39,10 @@ Public Class frmPC7
 
         ' Minutes used, plus any minutes in txtTraCharge; Val reads an empty box as 0. Example:
         ' txtTraCharge "10" and mySec 90 give 10 + 1.50 = 11.5.
-        txtDuration.Text = Val(txtTraCharge.Text) + FormatNumber(mySec / 60, , , , )
+        txtDuration.Text = Val(txtTraCharge.Text) + FormatNumber(mySec / 60)
         ' xRate is treated as a rate per hour. Example: 30 minutes at an xRate of 60 gives 30 in
         ' the local currency format.
-        txtCharge.Text = FormatCurrency(Val(txtDuration.Text) * xRate / 60, , , , )
+        txtCharge.Text = FormatCurrency(Val(txtDuration.Text) * xRate / 60)
 
         ' The list form shows the running charge for PC 7.
         frmPCListMC.lblP7.Text = txtCharge.Text
@@ -115,7 +115,7 @@ Public Class frmPC7
 
 
         Catch ex As Exception
-            MsgBox("Error No:" & CStr(Err.Number) & vbCrLf & Err.Description, MsgBoxStyle.Critical)
+            MsgBox("Error No:" & Err.Number & vbCrLf & Err.Description, MsgBoxStyle.Critical)
 
         End Try
         DBCommand.Dispose()
@@ -149,7 +149,7 @@ Public Class frmPC7
             DBCommand.Connection = DBConn
             DBCommand.ExecuteNonQuery()
         Catch ex As Exception
-            MsgBox("Error No:" & CStr(Err.Number) & vbCrLf & Err.Description, MsgBoxStyle.Critical)
+            MsgBox("Error No:" & Err.Number & vbCrLf & Err.Description, MsgBoxStyle.Critical)
         End Try
         DBCommand.Dispose()
         CloseDBConn()
@@ -442,7 +442,7 @@ Public Class frmPC7
         Try
             ' FormatCurrency throws on text that is not numeric; the box is then reset to 0 and
             ' focused again. These formatted strings are what UpdateInfo saves.
-            txtPrint.Text = FormatCurrency(txtPrint.Text, , , , )
+            txtPrint.Text = FormatCurrency(txtPrint.Text)
         Catch ex As Exception
             MsgBox("Enter number only")
             txtPrint.Text = "0"
@@ -452,7 +452,7 @@ Public Class frmPC7
 
     Private Sub txtPhotostat_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtPhotostat.LostFocus
         Try
-            txtPhotostat.Text = FormatCurrency(txtPhotostat.Text, , , , )
+            txtPhotostat.Text = FormatCurrency(txtPhotostat.Text)
         Catch ex As Exception
             MsgBox("Enter number only")
             txtPhotostat.Text = "0"
@@ -462,7 +462,7 @@ Public Class frmPC7
 
     Private Sub txtFNB_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtFNB.LostFocus
         Try
-            txtFNB.Text = FormatCurrency(txtFNB.Text, , , , )
+            txtFNB.Text = FormatCurrency(txtFNB.Text)
         Catch ex As Exception
             MsgBox("Enter number only")
             txtFNB.Text = "0"
@@ -472,7 +472,7 @@ Public Class frmPC7
 
     Private Sub txtPaid_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtPaid.LostFocus
         Try
-            txtPaid.Text = FormatCurrency(txtPaid.Text, , , , )
+            txtPaid.Text = FormatCurrency(txtPaid.Text)
         Catch ex As Exception
             MsgBox("Enter number only")
             txtPaid.Text = "0"

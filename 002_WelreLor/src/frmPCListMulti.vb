@@ -183,25 +183,14 @@ Public Class frmPCListMulti
     Private Sub lv_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lv.Click
         Try
 
-            Dim strPC, strIP, strStatus, strStartTime, strDuration, strCharges, strPaid, strNote As Object
-
             ' Item(0) throws when nothing is selected, for example on a click on an empty area.
             ' The empty Catch then leaves the panel unchanged.
-            strPC = lv.SelectedItems.Item(0).SubItems(0).Text
-            strIP = lv.SelectedItems.Item(0).SubItems(1).Text
-            strStatus = lv.SelectedItems.Item(0).SubItems(2).Text
-            strStartTime = lv.SelectedItems.Item(0).SubItems(3).Text
-            strDuration = lv.SelectedItems.Item(0).SubItems(4).Text
-            strCharges = lv.SelectedItems.Item(0).SubItems(5).Text
-            strPaid = lv.SelectedItems.Item(0).SubItems(6).Text
-            strNote = lv.SelectedItems.Item(0).SubItems(7).Text
-
-            lblPCNo.Text = strPC
-            lblIPNo.Text = strIP
-            lblStatus.Text = strStatus
-            lblCharge.Text = strCharges
-            txtPaid.Text = strPaid
-            txtNote.Text = strNote
+            lblPCNo.Text = lv.SelectedItems.Item(0).SubItems(0).Text
+            lblIPNo.Text = lv.SelectedItems.Item(0).SubItems(1).Text
+            lblStatus.Text = lv.SelectedItems.Item(0).SubItems(2).Text
+            lblCharge.Text = lv.SelectedItems.Item(0).SubItems(5).Text
+            txtPaid.Text = lv.SelectedItems.Item(0).SubItems(6).Text
+            txtNote.Text = lv.SelectedItems.Item(0).SubItems(7).Text
 
 
             ' Any status other than "Vacant" is treated as occupied for the enabled state of the
@@ -415,7 +404,7 @@ Public Class frmPCListMulti
         Dim strTotalMins As Object
         If Not (DBSet Is Nothing) Then
             ' The subitems are added in the column order PC No, IP, Status, Start, Duration,
-            ' Charges, Paid, Note. lv_Click and btnTransfer_Click read indexes 0 to 7, and
+            ' Charges, Paid, Note. lv_Click and btnTransfer_Click read them by index, and
             ' CalOverdue reads 5 and 6, so the order must not change.
             For Each dr In DBSet.Tables(0).Rows
 
@@ -753,20 +742,9 @@ Public Class frmPCListMulti
             Exit Sub
         End If
 
-        Dim strPC, strIP, strStatus, strStartTime, strDuration, strCharges, strPaid, strNote As Object
-
-        strPC = lv.SelectedItems.Item(0).SubItems(0).Text
-        strIP = lv.SelectedItems.Item(0).SubItems(1).Text
-        strStatus = lv.SelectedItems.Item(0).SubItems(2).Text
-        strStartTime = lv.SelectedItems.Item(0).SubItems(3).Text
-        strDuration = lv.SelectedItems.Item(0).SubItems(4).Text
-        strCharges = lv.SelectedItems.Item(0).SubItems(5).Text
-        strPaid = lv.SelectedItems.Item(0).SubItems(6).Text
-        strNote = lv.SelectedItems.Item(0).SubItems(7).Text
-
-        frmTransfer.lblPC.Text = strPC
-        frmTransfer.lblDuration.Text = strDuration
-        frmTransfer.lblCharge.Text = strCharges
+        frmTransfer.lblPC.Text = lv.SelectedItems.Item(0).SubItems(0).Text
+        frmTransfer.lblDuration.Text = lv.SelectedItems.Item(0).SubItems(4).Text
+        frmTransfer.lblCharge.Text = lv.SelectedItems.Item(0).SubItems(5).Text
         frmTransfer.lblPaid.Text = txtPaid.Text
         frmTransfer.lblNote.Text = txtNote.Text
         frmTransfer.ShowDialog()

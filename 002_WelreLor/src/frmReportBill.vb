@@ -176,7 +176,6 @@ Public Class frmReportBill
         ''''' DO NOT REMOVE THE CODES BELOW (THIS IS CORRECT)
 
         OpenDBConn()
-        DBCommand = New OleDbCommand
         DBCommand = New OleDbCommand("Select Sum (BillAmt) From TBill", DBConn)
         DBRead = DBCommand.ExecuteReader
 
@@ -201,7 +200,6 @@ Public Class frmReportBill
         ''''' DO NOT REMOVE THE CODES BELOW (THIS IS CORRECT)
 
         OpenDBConn()
-        DBCommand = New OleDbCommand
         DBCommand = New OleDbCommand("Select Sum (BillAmt) From TBill Where DateValue(BillDate)  = ?", DBConn)
         DBCommand.Parameters.AddWithValue("@BillDate", dtpTo.Value.Date)
         DBRead = DBCommand.ExecuteReader
@@ -224,7 +222,6 @@ Public Class frmReportBill
         ''''' DO NOT REMOVE THE CODES BELOW (THIS IS CORRECT)
         Try
             OpenDBConn()
-            DBCommand = New OleDbCommand
             DBCommand = New OleDbCommand("Select Sum (BillAmt) From TBill Where BillItem = ?", DBConn)
             DBCommand.Parameters.AddWithValue("@BillItem", cboItem.Text)
             DBRead = DBCommand.ExecuteReader

@@ -219,7 +219,6 @@ Public Class frmReportColl
     ''' </summary>
     Private Sub ShowSumColAll()
         OpenDBConn()
-        DBCommand = New OleDbCommand
         DBCommand = New OleDbCommand("Select Sum (ColAmt) From TCollection", DBConn)
         DBRead = DBCommand.ExecuteReader()
 
@@ -239,7 +238,6 @@ Public Class frmReportColl
     Private Sub ShowSumCol()
         Try
             OpenDBConn()
-            DBCommand = New OleDbCommand
             DBCommand = New OleDbCommand("Select Sum (ColAmt) From TCollection Where DateValue(ColDate) =  '" & dtpTo.Value.Date & "'", DBConn)
             DBRead = DBCommand.ExecuteReader()
 
@@ -257,7 +255,6 @@ Public Class frmReportColl
     Private Sub ShowSumDay()
         Try
             OpenDBConn()
-            DBCommand = New OleDbCommand
             DBCommand = New OleDbCommand("Select Sum (ColAmt) From TCollection Where ColDay = ?", DBConn)
             DBCommand.Parameters.AddWithValue("@ColDay", cboDay.Text)
             DBRead = DBCommand.ExecuteReader()
@@ -276,7 +273,6 @@ Public Class frmReportColl
     Private Sub ShowSumYear()
         Try
             OpenDBConn()
-            DBCommand = New OleDbCommand
             DBCommand = New OleDbCommand("Select Sum (ColAmt) From TCollection Where ColYear = '" & dtpYear.Text & "'", DBConn)
             DBRead = DBCommand.ExecuteReader()
 

@@ -245,7 +245,6 @@ Public Class frmReportPC
     ''' </summary>
     Private Sub ShowSumChargeAll()
         OpenDBConn()
-        DBCommand = New OleDbCommand
         DBCommand = New OleDbCommand("Select Sum (Charge) From TPCUse", DBConn)
         DBRead = DBCommand.ExecuteReader
         Try
@@ -268,7 +267,6 @@ Public Class frmReportPC
     Private Sub ShowSumCharge()
         Try
             OpenDBConn()
-            DBCommand = New OleDbCommand
             DBCommand = New OleDbCommand("Select Sum (Charge) From TPCUse Where DateValue(UseDate) = ?", DBConn)
             DBCommand.Parameters.AddWithValue("@UseDate", dtpTo.Value.Date)
             DBRead = DBCommand.ExecuteReader
@@ -286,7 +284,6 @@ Public Class frmReportPC
     Private Sub ShowSumChargeDay()
         Try
             OpenDBConn()
-            DBCommand = New OleDbCommand
             DBCommand = New OleDbCommand("Select Sum (Charge) From TPCUse Where UseDay = ?", DBConn)
             DBCommand.Parameters.AddWithValue("@UseDay", cboDay.Text)
             DBRead = DBCommand.ExecuteReader
@@ -304,7 +301,6 @@ Public Class frmReportPC
     Private Sub ShowSumChargeUser()
         Try
             OpenDBConn()
-            DBCommand = New OleDbCommand
             DBCommand = New OleDbCommand("Select Sum (Charge) From TPCUse Where UserName = ?", DBConn)
             DBCommand.Parameters.AddWithValue("@UserName", cboUser.Text)
             DBRead = DBCommand.ExecuteReader
@@ -321,7 +317,6 @@ Public Class frmReportPC
 
     Private Sub ShowSumPaidAll()
         OpenDBConn()
-        DBCommand = New OleDbCommand
         DBCommand = New OleDbCommand("Select Sum (Paid) From TPCUse", DBConn)
         DBRead = DBCommand.ExecuteReader
         Try
@@ -338,7 +333,6 @@ Public Class frmReportPC
     Private Sub ShowSumPaid()
         Try
             OpenDBConn()
-            DBCommand = New OleDbCommand
             DBCommand = New OleDbCommand("Select Sum (Paid) From TPCUse Where DateValue(UseDate) = ?", DBConn)
             DBCommand.Parameters.AddWithValue("@UseDate", dtpTo.Value.Date)
             DBRead = DBCommand.ExecuteReader
@@ -355,7 +349,6 @@ Public Class frmReportPC
     Private Sub ShowSumPaidDay()
         Try
             OpenDBConn()
-            DBCommand = New OleDbCommand
             DBCommand = New OleDbCommand("Select Sum (Paid) From TPCUse Where UseDay = ?", DBConn)
             DBCommand.Parameters.AddWithValue("@UseDay", cboDay.Text)
             DBRead = DBCommand.ExecuteReader
@@ -372,7 +365,6 @@ Public Class frmReportPC
     Private Sub ShowSumPaidUser()
         Try
             OpenDBConn()
-            DBCommand = New OleDbCommand
             DBCommand = New OleDbCommand("Select Sum (Paid) From TPCUse Where UserName = ?", DBConn)
             DBCommand.Parameters.AddWithValue("@UserName", cboUser.Text)
             DBRead = DBCommand.ExecuteReader

@@ -26,7 +26,6 @@ Public Class frmReportPNL
 
     Private Sub CalcColl()
         OpenDBConn()
-        DBCommand = New OleDbCommand
         DBCommand = New OleDbCommand("Select Sum (ColAmt) From TCollection Where ColYear = ?", DBConn)
         ' The picker shows only "yyyy", so its text is the bare year, e.g. "2023", matched against
         ' ColYear.
@@ -47,7 +46,6 @@ Public Class frmReportPNL
 
     Private Sub CalcCollAll()
         OpenDBConn()
-        DBCommand = New OleDbCommand
         DBCommand = New OleDbCommand("Select Sum (ColAmt) From TCollection", DBConn)
         DBRead = DBCommand.ExecuteReader
         Try
@@ -63,7 +61,6 @@ Public Class frmReportPNL
 
     Private Sub CalcBill()
         OpenDBConn()
-        DBCommand = New OleDbCommand
         DBCommand = New OleDbCommand("Select Sum (BillAmt) From TBill Where BillYear = ?", DBConn)
         DBCommand.Parameters.AddWithValue("?", dtpSortTo.Text)
         DBRead = DBCommand.ExecuteReader
@@ -80,7 +77,6 @@ Public Class frmReportPNL
 
     Private Sub CalcBillAll()
         OpenDBConn()
-        DBCommand = New OleDbCommand
         DBCommand = New OleDbCommand("Select Sum (BillAmt) From TBill", DBConn)
         DBRead = DBCommand.ExecuteReader
         Try
