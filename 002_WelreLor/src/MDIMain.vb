@@ -67,9 +67,8 @@ Public Class MDIMain
     Private Sub ToolExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolExit.Click
         Dim response As Integer
         response = MsgBox("Sure to exit?", MsgBoxStyle.OkCancel)
-        ' MsgBox returns 1 for OK; Cancel returns 2 and leaves the app running. End skips
-        ' FormClosing, so no second prompt appears.
-        If response = 1 Then
+        ' Cancel leaves the app running. End skips FormClosing, so no second prompt appears.
+        If response = MsgBoxResult.Ok Then
             End
         End If
     End Sub

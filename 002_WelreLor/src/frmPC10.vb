@@ -549,8 +549,8 @@ Public Class frmPC10
         booShutdown = False
         booBlock = False
         booUnblock = False
-        ' 6 is the Yes result. The flags are already set, but nothing is sent if the answer is No.
-        If MsgBox("Sure to update PC-10? It may take a while.", MsgBoxStyle.YesNo) = 6 Then
+        ' The flags are already set, but nothing is sent if the answer is No.
+        If MsgBox("Sure to update PC-10? It may take a while.", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
             Try
                 Cursor = Cursors.WaitCursor
                 trSendMessage = New System.Threading.Thread(AddressOf SendMessage)

@@ -399,8 +399,8 @@ Public Class frmPC11
     End Sub
 
     Private Sub chkToStop_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkToStop.CheckedChanged
-        ' CheckState 1 is Checked. The stop time can only be edited while the box is ticked.
-        If chkToStop.CheckState = 1 Then
+        ' The stop time can only be edited while the box is ticked.
+        If chkToStop.CheckState = CheckState.Checked Then
             dtpPrepaid.Enabled = True
         Else
             dtpPrepaid.Enabled = False
@@ -413,7 +413,7 @@ Public Class frmPC11
     Private Sub CheckAlarm()
         ' Reached once the picked time of day has come, also by a late tick that
         ' skipped that very second.
-        If chkToStop.CheckState = 1 AndAlso StopTimeReached(dtpPrepaid.Text) Then
+        If chkToStop.CheckState = CheckState.Checked AndAlso StopTimeReached(dtpPrepaid.Text) Then
             Try
                 ' Repeats StopPC's steps. Unchecking the box stops further CheckAlarm calls, so
                 ' the alarm fires once.

@@ -143,8 +143,7 @@ Public Class frmPCListMulti
 
             If strStatus = "Occupied" Then
                 intMsg = MsgBox("Sure to Stop PC?", MsgBoxStyle.OkCancel)
-                ' For an OkCancel box, 1 is the value returned for OK.
-                If intMsg <> 1 Then
+                If intMsg <> MsgBoxResult.Ok Then
                     Exit For
                 End If
 
@@ -159,7 +158,7 @@ Public Class frmPCListMulti
                 Exit For
             ElseIf strStatus = "Vacant" Then
                 intMsg = MsgBox("Sure to Start PC?", MsgBoxStyle.OkCancel)
-                If intMsg <> 1 Then
+                If intMsg <> MsgBoxResult.Ok Then
                     Exit For
                 End If
 
