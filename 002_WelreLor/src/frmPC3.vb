@@ -100,7 +100,7 @@ Public Class frmPC3
             DBCommand.Parameters.AddWithValue("@TID", lblID.Text)
             DBCommand.Parameters.AddWithValue("@PCNo", Me.Text)
             DBCommand.Parameters.AddWithValue("@UseDate", MDIMain.ToolDate.Text)
-            DBCommand.Parameters.AddWithValue("@UseDay", [System].DateTime.Now.DayOfWeek.ToString)
+            DBCommand.Parameters.AddWithValue("@UseDay", Date.Now.DayOfWeek.ToString)
             DBCommand.Parameters.AddWithValue("@Paid", txtPaid.Text)
             DBCommand.Parameters.AddWithValue("@Charge", txtCharge.Text)
             ' tmStart is already off here, so this is the time shown at the last tmStart tick

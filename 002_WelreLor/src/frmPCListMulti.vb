@@ -289,7 +289,7 @@ Public Class frmPCListMulti
             ' CheckState is stored as text: Unchecked gives "0" and Checked gives "1".
             DBCommand.Parameters.AddWithValue("@Prepaid", CStr(CInt(chkToStop.CheckState)))
             DBCommand.Parameters.AddWithValue("@PCNote", txtNote.Text)
-            DBCommand.Parameters.AddWithValue("@DateYear", CStr(DateAndTime.Now.Year))
+            DBCommand.Parameters.AddWithValue("@DateYear", CStr(Now.Year))
             DBCommand.Parameters.AddWithValue("@PCNo", lblPCNo.Text)
 
             DBCommand.Connection = DBConn
